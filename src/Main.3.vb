@@ -1,0 +1,486 @@
+Imports System.Runtime.InteropServices
+
+Imports System.Drawing
+Imports System.Drawing.Imaging
+
+Imports TSSFL
+Imports TSSFL.Utility
+Imports TSSFL.UIControl
+Imports TSSFL.Security
+
+Partial Public Class Main
+    Inherits System.Windows.Forms.Form
+
+#Region " REGION: Code"
+
+    Private Sub Convert()
+        Dim doed As Boolean = False
+        Dim tmpFolder As String = String.Empty
+        Dim outFolder As String = String.Empty
+        Dim o As Dictionary(Of String, String)
+
+        Dim i As Integer = 1
+        ' All controls are disabled and the form is made non-resizable for the duration of the
+        ' run. Both are restored after the loop.
+        For Each ctrl As Control In Me.Controls
+            ctrl.Enabled = False
+        Next
+        Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
+        Me.MaximizeBox = False
+        With pProgress
+            .Left = tlv.Left
+            ' Pins the progress panel across the bottom edge of the list.
+            .Top = tlv.Top + tlv.Height - .Height
+            .Width = tlv.Width
+        End With
+        lProgText.Text = String.Empty
+        lProgText.Width = 0
+        pProgress.Visible = True
+        pProgress.Enabled = True
+        pProgress.BringToFront()
+
+        For Each lvi As Windows.Forms.ListViewItem In tlv.Items
+            lProgText.Text = SelfService.GetWord("converting1") + " " + i.ToString + " / " + tlv.Items.Count.ToString + " PDF(s)..."
+            ' The bar grows in proportion to i, e.g. width 400 with 5 items at i = 2 gives 160. i
+            ' advances only for items that reach conversion.
+            lProgText.Width = pProgress.Width / tlv.Items.Count * i
+            o = lvi.Tag
+            If Not FileIO.FileSystem.FileExists(lvi.ToolTipText) Then
+                lvi.SubItems(4).Text = SelfService.GetWord("no_exist")
+                o("result") = "no_exist"
+                lvi.SubItems(4).ForeColor = Color.Red
+            Else
+                If lvi.SubItems(4).Text <> SelfService.GetWord("need_pass") Then
+                    ' Items whose status is one of the listed words are always converted. Items
+                    ' already showing an output name are converted again only when _convertAgain
+                    ' is not No.
+                    Dim stillWant As Boolean = (Utility.General.InStrings(lvi.SubItems(4).Text, (New String() {SelfService.GetWord("need_pass"), SelfService.GetWord("ready"), SelfService.GetWord("no_exist"), SelfService.GetWord("error")}))) OrElse (Me._convertAgain <> MsgBoxResult.No)
+
+                    If stillWant Then
+                        tmpFolder = String.Empty
+                        If rbSame.Checked Then
+                            outFolder = System.IO.Path.GetDirectoryName(lvi.ToolTipText)
+                        Else
+                            outFolder = tbPath.Text
+                        End If
+                        ' A non-ASCII output path sends the export to a temporary folder under
+                        ' CommonApplicationData. The final move below still targets outFolder.
+                        If Not Utility.General.PureAscii(outFolder) Then
+                            tmpFolder = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) + "\TSSPTJ_Temp_Data\Output"
+                            FileIO.FileSystem.CreateDirectory(tmpFolder)
+                        End If
+
+                        Dim fromP As String = String.Empty
+                        Dim toP As String = String.Empty
+                        Dim pages As String = String.Empty
+                        ' "all" becomes 1 to the page count in column 2. "3" becomes 3 to 3, and
+                        ' "2-5" becomes 2 to 5.
+                        pages = lvi.SubItems(3).Text.ToLower.Trim
+                        If pages = SelfService.GetWord("all_l") Then
+                            fromP = "1"
+                            toP = lvi.SubItems(2).Text
+                        Else
+                            Dim s() As String = pages.Split("-")
+                            If s.Length = 1 Then
+                                fromP = s(0).Trim
+                                toP = fromP
+                            Else
+                                fromP = s(0).Trim
+                                toP = s(1).Trim
+                            End If
+                        End If
+
+
+                        ' gdf is the format code handed to ExportIMG and gif is the format used by
+                        ' the later re-save steps. GIF shares the JPEG code. PCX and TGA leave gif
+                        ' unset, which is why every stage that saves with gif is skipped for them.
+                        Dim gdf As Integer
+                        Dim gif As ImageFormat
+                        Select Case True
+                            Case rbJPG.Checked
+                                gdf = 2
+                                gif = ImageFormat.Jpeg
+                            Case rbBMP.Checked
+                                gdf = 1
+                                gif = ImageFormat.Bmp
+                            Case rbTIF.Checked
+                                gdf = 3
+                                gif = ImageFormat.Tiff
+                            Case rbPNG.Checked
+                                gdf = 4
+                                gif = ImageFormat.Png
+                            Case rbGIF.Checked
+                                gdf = 2
+                                gif = ImageFormat.Jpeg
+                            Case rbPCX.Checked
+                                gdf = 6
+                            Case rbTGA.Checked
+                                gdf = 7
+                        End Select
+                        Dim wPos As TImage.WatermarkPosition
+                        Try
+
+                            Dim tmp_pdf As String = String.Empty
+                            Dim out_path As String = String.Empty
+                            ' A non-empty tmp_path in the item's tag is read instead of the source
+                            ' PDF.
+                            If o("tmp_path").Length > 0 Then
+                                tmp_pdf = o("tmp_path")
+                            Else
+                                tmp_pdf = lvi.ToolTipText
+                            End If
+                            If tmpFolder.Length > 0 Then
+                                out_path = tmpFolder
+                            Else
+                                out_path = outFolder
+                            End If
+
+                            Dim idoc As Integer = SelfService.OpenPDF(tmp_pdf, o.Item("pwd"))
+                            ' Colour depth is 24 when the color setting is "T", and 8 otherwise.
+                            ' Pages are written into out_path\ptjtmp, which is the folder currDir
+                            ' points at next.
+                            SelfService.ExportIMG(idoc, out_path + "\ptjtmp", "", gdf, My.Settings.resolution, IIf(My.Settings.color = "T", 24, 8), fromP, toP, 0)
+                            SelfService.ClosePDF(idoc)
+
+                            Dim currDir As IO.DirectoryInfo = New IO.DirectoryInfo(IIf(tmpFolder.Length > 0, tmpFolder, outFolder).ToString & "\ptjtmp")
+
+
+                            ' Skipped for PCX and TGA because gif is Nothing for those formats.
+                            If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
+                                With My.Settings
+                                    If .use_header OrElse .use_footer Then
+                                        '	Header
+                                        If .use_header Then
+                                            '	Header of PDF
+                                            Select Case .header_pos
+                                                Case "L"
+                                                    wPos = TImage.WatermarkPosition.TopLeft
+                                                Case "C"
+                                                    wPos = TImage.WatermarkPosition.TopCenter
+                                                Case "R"
+                                                    wPos = TImage.WatermarkPosition.TopRight
+                                            End Select
+                                            Try
+                                                ' Each stage writes into a sibling folder and then
+                                                ' merges it back over currDir with overwrite, so the
+                                                ' same file names pass to the next stage. GetFiles
+                                                ' lists only files, so the temporary subfolder is
+                                                ' never processed itself. Errors are swallowed, and
+                                                ' later stages go on with whatever files are left.
+                                                FileIO.FileSystem.CreateDirectory(currDir.FullName & "\headertmp")
+                                                For Each f As IO.FileInfo In currDir.GetFiles
+                                                    ' Transparency is a percentage mapped to alpha, e.g.
+                                                    ' header_trans 40 gives 255 - 102 = 153, and 100
+                                                    ' gives 0.
+                                                    TImage.AddWatermarkText(f.FullName, currDir.FullName & "\headertmp\" & f.Name, gif, .header_text, .header_fn, .header_fs, .header_bold, .header_italic, .header_under, wPos, Color.FromArgb(.header_color), 255 - .header_trans * 2.55)
+                                                Next
+                                                FileIO.FileSystem.MoveDirectory(currDir.FullName & "\headertmp", currDir.FullName, True)
+                                            Catch ex As Exception
+                                            End Try
+                                        End If
+                                        If .use_footer Then
+                                            '	Footer of PDF
+                                            Select Case .footer_pos
+                                                Case "L"
+                                                    wPos = TImage.WatermarkPosition.BottomLeft
+                                                Case "C"
+                                                    wPos = TImage.WatermarkPosition.BottomCenter
+                                                Case "R"
+                                                    wPos = TImage.WatermarkPosition.BottomRight
+                                            End Select
+                                            Try
+                                                FileIO.FileSystem.CreateDirectory(currDir.FullName & "\footertmp")
+                                                For Each f As IO.FileInfo In currDir.GetFiles
+                                                    TImage.AddWatermarkText(f.FullName, currDir.FullName & "\footertmp\" & f.Name, gif, .footer_text, .footer_fn, .footer_fs, .footer_bold, .footer_italic, .footer_under, wPos, Color.FromArgb(.footer_color), 255 - .footer_trans * 2.55)
+                                                Next
+                                                FileIO.FileSystem.MoveDirectory(currDir.FullName & "\footertmp", currDir.FullName, True)
+                                            Catch ex As Exception
+                                            End Try
+                                        End If
+                                    End If
+                                End With
+                            End If
+
+
+                            If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
+                                If My.Settings.rotate Then
+                                    Try
+                                        FileIO.FileSystem.CreateDirectory(currDir.FullName & "\rotatetmp")
+                                        For Each f As IO.FileInfo In currDir.GetFiles
+                                            ' Image.FromFile keeps the source file open, so
+                                            ' rotated copies go to rotatetmp instead of being
+                                            ' saved in place. The angle is negated when direction
+                                            ' is "L".
+                                            SelfService.Rotate(Image.FromFile(f.FullName), IIf(My.Settings.direction = "L", -(My.Settings.rotate), My.Settings.rotate)).Save(currDir.FullName & "\rotatetmp" & "\" & f.Name, gif)
+                                        Next
+                                        FileIO.FileSystem.MoveDirectory(currDir.FullName & "\rotatetmp", currDir.FullName, True)
+                                    Catch ex As Exception
+                                    End Try
+                                End If
+                            End If
+
+                            ' The centre text is added only while licenseType is empty.
+                            If (licenseType.Length < 1) Then
+                                If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
+                                    Try
+                                        FileIO.FileSystem.CreateDirectory(currDir.FullName & "\watertmp")
+                                        For Each f As IO.FileInfo In currDir.GetFiles
+                                            '   to unregistered version, but if in trial, it is not for free!
+                                            TImage.AddWatermarkText(f.FullName, currDir.FullName & "\watertmp" & "\" & f.Name, gif, "Converted by PDF to JPG" & vbCrLf & vbCrLf & My.Settings.u_home_clean, "Arial", 29, False, False, False, TImage.WatermarkPosition.MiddleCenter, Color.Red, 99)
+                                        Next
+                                        FileIO.FileSystem.MoveDirectory(currDir.FullName & "\watertmp", currDir.FullName, True)
+                                    Catch ex As Exception
+                                    End Try
+                                End If
+                            End If
+
+                            If rbGIF.Checked Then
+                                Try
+                                    For Each f As IO.FileInfo In currDir.GetFiles
+                                        Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(f.FullName)
+                                        ' GIF output is exported as JPEG (see the format
+                                        ' selection), then each file is re-saved as GIF and the
+                                        ' JPEGs are deleted. The image is disposed first so that
+                                        ' Kill can remove the file FromFile held open.
+                                        img.Save(f.DirectoryName + "\" + f.Name.ToLower.Replace(".jpg", ".gif"), ImageFormat.Gif)
+                                        img.Dispose()
+                                    Next
+                                    Kill(currDir.FullName & "\*.jpg")
+                                Catch ex As Exception
+                                End Try
+                            End If
+
+                            If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
+                                If My.Settings.com_output Then
+                                    Try
+                                        FileIO.FileSystem.CreateDirectory(currDir.FullName & "\combinetmp")
+
+                                        Dim strSearch As List(Of String)
+                                        Dim alf As New List(Of String)
+                                        For Each f As IO.FileInfo In currDir.GetFiles()
+                                            alf.Add(f.FullName)
+                                        Next
+                                        ' Sorting the full paths fixes the page order inside each
+                                        ' combined image.
+                                        alf.Sort()
+
+                                        ' With com_images_num 0, or at least the file count, all
+                                        ' images go into one "00001" file. Otherwise they are
+                                        ' grouped. For example, 7 files with com_images_num 3 give
+                                        ' k = 0, 3, 6 and groups of 3, 3 and 1.
+                                        If My.Settings.com_images_num = 0 OrElse My.Settings.com_images_num >= alf.Count Then
+                                            TImage.CombineImages(alf, My.Settings.com_direction, currDir.FullName & "\combinetmp\00001" & IO.Path.GetExtension(alf(0)), IIf(rbGIF.Checked, ImageFormat.Gif, gif), Color.FromArgb(My.Settings.com_bgcolor), My.Settings.com_margin, My.Settings.com_spacing)
+                                        Else
+                                            Dim max As Integer = alf.Count - 1
+                                            Dim j As Integer = 1
+                                            For k As Integer = 0 To max Step My.Settings.com_images_num
+                                                If k + My.Settings.com_images_num > max Then
+                                                    strSearch = alf.GetRange(k, max + 1 - k)
+                                                Else
+                                                    strSearch = alf.GetRange(k, My.Settings.com_images_num)
+                                                End If
+                                                ' A lone leftover image is moved as it is rather
+                                                ' than combined. It still gets the next "0000"+j
+                                                ' name, so j = 12 gives "000012".
+                                                If strSearch.Count = 1 Then
+                                                    Rename(strSearch(0), currDir.FullName & "\combinetmp\" & "0000" & j.ToString & IO.Path.GetExtension(alf(0)))
+                                                Else
+                                                    TImage.CombineImages(strSearch, My.Settings.com_direction, currDir.FullName & "\combinetmp\" & "0000" & j.ToString & IO.Path.GetExtension(alf(0)), IIf(rbGIF.Checked, ImageFormat.Gif, gif), Color.FromArgb(My.Settings.com_bgcolor), My.Settings.com_margin, My.Settings.com_spacing)
+                                                End If
+                                                j += 1
+                                            Next
+                                        End If
+                                        ' Only files are deleted here, so the combinetmp subfolder
+                                        ' survives and is then merged back over currDir.
+                                        Kill(currDir.FullName & "\*")
+                                        FileIO.FileSystem.MoveDirectory(currDir.FullName & "\combinetmp", currDir.FullName, True)
+                                    Catch ex As Exception
+                                    End Try
+                                End If
+                            End If
+
+                            For Each f As IO.FileInfo In currDir.GetFiles
+                                ' A single page, or a single remaining file, is named after the
+                                ' PDF, e.g. "report.pdf" to "report.jpg".
+                                If CInt(toP) - CInt(fromP) = 0 OrElse currDir.GetFiles.Length = 1 Then  'if only one file then rename it by the PDF file name
+                                    Rename(f.FullName, f.DirectoryName + "\" + System.IO.Path.GetFileNameWithoutExtension(lvi.Text) + System.IO.Path.GetExtension(lvi.Text).ToLower.Replace(".pdf", f.Extension))
+                                Else
+                                    ' The file stem is read as a number, which assumes a
+                                    ' three-letter extension and an all-digit stem such as
+                                    ' "00001.jpg" (read as 1). Any other name throws here, and the
+                                    ' whole item is marked as an error.
+                                    Dim nIdx As Integer = f.Name.Substring(0, f.Name.Length - 4)
+                                    If My.Settings.file_no = "Z" Then
+                                        '   Use a zero to the left of the page number, no zero otherwise
+                                        Rename(f.FullName, f.DirectoryName + "\" + System.IO.Path.GetFileNameWithoutExtension(lvi.Text) + Strings.Format(nIdx, StrDup(CInt(lvi.SubItems(2).Text).ToString.Length, "0")) + f.Extension)
+                                    Else
+                                        Rename(f.FullName, f.DirectoryName + "\" + System.IO.Path.GetFileNameWithoutExtension(lvi.Text) + nIdx.ToString + f.Extension)
+                                    End If
+                                End If
+                            Next
+
+                            Dim finalPath As String = String.Empty
+                            If My.Settings.sub_folder Then
+                                '   In one sub folder
+                                finalPath = outFolder + "\" + System.IO.Path.GetFileNameWithoutExtension(lvi.Text)
+                                ' An existing file or folder with that name gets the first free
+                                ' suffix from 0 to 10000, e.g. "report0". If none is free, the
+                                ' bare name is kept and the move merges with overwrite.
+                                If FileIO.FileSystem.FileExists(finalPath) OrElse FileIO.FileSystem.DirectoryExists(finalPath) Then
+                                    For n As Integer = 0 To 10000
+                                        If Not (FileIO.FileSystem.FileExists(finalPath + n.ToString)) AndAlso Not (FileIO.FileSystem.DirectoryExists(finalPath + n.ToString)) Then
+                                            finalPath += n.ToString
+                                            Exit For
+                                        End If
+                                    Next
+                                End If
+                                FileIO.FileSystem.MoveDirectory(currDir.FullName, finalPath, True)
+                            Else
+                                '                   No sub folder
+                                '   Move all files to parent folder
+                                finalPath = outFolder
+                                Dim checkPath As String = String.Empty
+                                For Each f As IO.FileInfo In currDir.GetFiles
+                                    checkPath = finalPath + "\" + f.Name
+                                    If FileIO.FileSystem.FileExists(checkPath) OrElse FileIO.FileSystem.DirectoryExists(checkPath) Then
+                                        For n As Integer = 0 To 10000
+                                            ' checkPath is reassigned on every pass, so the
+                                            ' suffixes pile up: a taken "p.jpg" is tried as
+                                            ' "p0.jpg", then "p01.jpg", then "p012.jpg", and so on
+                                            ' until a free name is found.
+                                            checkPath = System.IO.Path.GetDirectoryName(checkPath) + "\" + System.IO.Path.GetFileNameWithoutExtension(checkPath) + n.ToString + System.IO.Path.GetExtension(checkPath)
+                                            If Not (FileIO.FileSystem.FileExists(checkPath)) AndAlso Not (FileIO.FileSystem.DirectoryExists(checkPath)) Then
+                                                Exit For
+                                            End If
+                                        Next
+                                    End If
+                                    Rename(f.FullName, checkPath)
+                                Next
+                                ' Removes the now-empty ptjtmp folder, together with anything left
+                                ' in it.
+                                FileIO.FileSystem.DeleteDirectory(currDir.FullName, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                            End If
+
+                            ' The status column shows the output name, and out_path is what the
+                            ' "view now" prompt opens afterwards.
+                            lvi.SubItems(4).Text = System.IO.Path.GetFileName(finalPath)
+                            o("result") = String.Empty
+                            o("out_path") = finalPath
+                            lvi.SubItems(4).ForeColor = Color.Blue
+                            doed = True
+                        Catch ex As Exception
+                            lvi.SubItems(4).Text = SelfService.GetWord("error")
+                            o("result") = "error"
+                            lvi.SubItems(4).ForeColor = Color.Red
+                            o("out_path") = String.Empty
+                        End Try
+                        i += 1
+                        ' Lets the progress panel repaint between PDFs while the controls stay
+                        ' disabled.
+                        Application.DoEvents()
+                    End If
+                End If
+            End If
+        Next
+
+        lProgText.Text = SelfService.GetWord("done")
+        lProgText.Width = pProgress.Width
+        ' The sound plays only when the configured file exists.
+        If FileIO.FileSystem.FileExists(My.Settings.play_sound) Then
+            My.Computer.Audio.Play(My.Settings.play_sound)
+        End If
+
+        If doed Then
+            If MsgBox(SelfService.GetWord("complete") + vbCrLf + SelfService.GetWord("view_now"), MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "PDF to JPG") = MsgBoxResult.Yes Then
+                For Each lvi As ListViewItem In tlv.Items
+                    o = lvi.Tag
+                    ' Only existing folders are opened. Items that failed have an empty out_path.
+                    If FileIO.FileSystem.DirectoryExists(o("out_path")) Then TFile.ExecFileFolder(o("out_path"), AppWinStyle.NormalFocus)
+                Next
+            End If
+        End If
+
+        ' Re-sorts the list because the status column has changed.
+        tlv.Sort()
+
+        For Each ctrl As Control In Me.Controls
+            ctrl.Enabled = True
+        Next
+        Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
+        Me.MaximizeBox = True
+        ' Re-runs the layout now that the border is sizable again.
+        Me.Me_Resize(Me, New EventArgs())
+        pProgress.Visible = False
+    End Sub
+
+    Private Sub cms_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cms.ItemClicked
+
+        ' Errors are skipped unless startPath ends in "Debug".
+        If Not startPath Like "*Debug" Then On Error Resume Next
+        cms.Visible = False
+        Select Case e.ClickedItem.Name
+            Case "tsmiAdd"
+                bOpen.PerformClick()
+            Case "tsmiRemove"
+                bRemove.PerformClick()
+
+            Case "tsmiEmpty"
+                bEmpty.PerformClick()
+            Case "tsmiPDF"
+                Me.ViewIn("F")
+            Case "tsmiPDFLoc"
+                Me.ViewIn("D")
+            Case "tsmiOutput"
+                bViewOutput.PerformClick()
+        End Select
+
+    End Sub
+
+    Private Sub ViewIn(ByVal type As String)
+        If Not startPath Like "*Debug" Then On Error Resume Next
+        Dim openImgInFront As Boolean = False
+        For Each lvi As ListViewItem In tlv.SelectedItems
+            If type = "F" Then
+                If FileIO.FileSystem.FileExists(lvi.ToolTipText) Then
+                    Utility.TFile.ExecFileFolder(lvi.ToolTipText, AppWinStyle.NormalFocus)
+                    openImgInFront = True
+                End If
+            Else
+                If FileIO.FileSystem.DirectoryExists(System.IO.Path.GetDirectoryName(lvi.ToolTipText)) Then
+                    Utility.TFile.ExecFileFolder(System.IO.Path.GetDirectoryName(lvi.ToolTipText), AppWinStyle.NormalFocus)
+                    openImgInFront = True
+                End If
+            End If
+        Next
+
+        ' Also shown when nothing is selected, or when no selected item's file or folder exists.
+        If Not openImgInFront Then
+            MsgBox(SelfService.GetWord("no_pdf_view"), MsgBoxStyle.Information, "PDF to JPG")
+        End If
+    End Sub
+
+    Private Sub Me_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        If Not startPath Like "*Debug" Then On Error Resume Next
+        Select Case e.KeyCode
+            Case Windows.Forms.Keys.Delete
+                ' Delete is left to editing controls so that it edits their text instead of
+                ' removing list items.
+                If Not Utility.General.InStrings(Me.ActiveControl.Name, New String() {"tbPath", "nudRes", "cb", "nudDegree"}) Then
+                    bRemove.PerformClick()
+                End If
+            Case Windows.Forms.Keys.F5
+                bDo.PerformClick()
+        End Select
+        If e.Control Then
+            Select Case e.KeyCode
+                Case Windows.Forms.Keys.O
+                    bOpen.PerformClick()
+                Case Windows.Forms.Keys.E
+                    bEmpty.PerformClick()
+                Case Windows.Forms.Keys.W
+                    bViewOutput.PerformClick()
+            End Select
+        End If
+    End Sub
+#End Region
+End Class
