@@ -198,7 +198,7 @@ Partial Public Class Main
         Top = (Screen.PrimaryScreen.WorkingArea.Height - Height) * 0.382
     End Sub
 
-    Private Sub LoadSettings()
+    Friend Sub LoadSettings()
         If Not startPath Like "*Debug" Then On Error Resume Next
         ' An empty format falls back to JPG. An unknown value leaves the radio buttons as they
         ' are.

@@ -13,7 +13,7 @@ Partial Public Class Main
 
 #Region " REGION: Code"
 
-    Private Sub Convert()
+    Friend Sub Convert()
         Dim doed As Boolean = False
         Dim tmpFolder As String = String.Empty
         Dim outFolder As String = String.Empty
@@ -344,11 +344,10 @@ Partial Public Class Main
                                     checkPath = finalPath + "\" + f.Name
                                     If FileIO.FileSystem.FileExists(checkPath) OrElse FileIO.FileSystem.DirectoryExists(checkPath) Then
                                         For n As Integer = 0 To 10000
-                                            ' checkPath is reassigned on every pass, so the
-                                            ' suffixes pile up: a taken "p.jpg" is tried as
-                                            ' "p0.jpg", then "p01.jpg", then "p012.jpg", and so on
-                                            ' until a free name is found.
-                                            checkPath = System.IO.Path.GetDirectoryName(checkPath) + "\" + System.IO.Path.GetFileNameWithoutExtension(checkPath) + n.ToString + System.IO.Path.GetExtension(checkPath)
+                                            ' Each try is built from the file's own name: a taken
+                                            ' "p.jpg" is tried as "p0.jpg", then "p1.jpg", then
+                                            ' "p2.jpg", and so on until a free name is found.
+                                            checkPath = finalPath + "\" + System.IO.Path.GetFileNameWithoutExtension(f.Name) + n.ToString + f.Extension
                                             If Not (FileIO.FileSystem.FileExists(checkPath)) AndAlso Not (FileIO.FileSystem.DirectoryExists(checkPath)) Then
                                                 Exit For
                                             End If

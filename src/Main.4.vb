@@ -206,7 +206,7 @@ Partial Public Class Main
                 Dim licStr As String = licCompany & "|!" & licUser & "|!" & licenseType & "|!" & licensedPCs & "|!" & licExpire
                 ' Support URL, "/", then the Base64 of the five fields joined by "|!". Five
                 ' single-letter fields give 13 bytes, which become 20 Base64 characters.
-                My.Settings.u_show_help = My.Settings.u_support & "/" & Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(licStr))
+                My.Settings.u_show_help = My.Settings.u_support & "/" & System.Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(licStr))
                 ' Reached only through Exit Do, so a key is saved only after verification returns
                 ' an empty string.
                 My.Settings.key = key
@@ -228,7 +228,7 @@ Partial Public Class Main
         End Select
     End Sub
 
-    Private Sub AddFiles(ByRef fn() As String)
+    Friend Sub AddFiles(ByRef fn() As String)
         If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If
