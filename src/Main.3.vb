@@ -211,7 +211,7 @@ Partial Public Class Main
                                             ' rotated copies go to rotatetmp instead of being
                                             ' saved in place. The angle is negated when direction
                                             ' is "L".
-                                            SelfService.Rotate(Image.FromFile(f.FullName), IIf(My.Settings.direction = "L", -(My.Settings.rotate), My.Settings.rotate)).Save(currDir.FullName & "\rotatetmp" & "\" & f.Name, gif)
+                                            SelfService.Rotate(Image.FromFile(NativePath(f.FullName)), IIf(My.Settings.direction = "L", -(My.Settings.rotate), My.Settings.rotate)).Save(NativePath(currDir.FullName & "\rotatetmp" & "\" & f.Name), gif)
                                         Next
                                         FileIO.FileSystem.MoveDirectory(currDir.FullName & "\rotatetmp", currDir.FullName, True)
                                     Catch ex As Exception
@@ -237,12 +237,12 @@ Partial Public Class Main
                             If rbGIF.Checked Then
                                 Try
                                     For Each f As IO.FileInfo In currDir.GetFiles
-                                        Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(f.FullName)
+                                        Dim img As System.Drawing.Image = System.Drawing.Image.FromFile(NativePath(f.FullName))
                                         ' GIF output is exported as JPEG (see the format
                                         ' selection), then each file is re-saved as GIF and the
                                         ' JPEGs are deleted. The image is disposed first so that
                                         ' Kill can remove the file FromFile held open.
-                                        img.Save(f.DirectoryName + "\" + f.Name.ToLower.Replace(".jpg", ".gif"), ImageFormat.Gif)
+                                        img.Save(NativePath(f.DirectoryName + "\" + f.Name.ToLower.Replace(".jpg", ".gif")), ImageFormat.Gif)
                                         img.Dispose()
                                     Next
                                     Kill(currDir.FullName & "\*.jpg")

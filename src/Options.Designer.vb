@@ -121,7 +121,7 @@ Partial Class Options
         Me.rbGray.AccessibleDescription = "greyscale"
         Me.rbGray.AutoSize = True
         Me.rbGray.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.rbGray.Location = New System.Drawing.Point(200, 52)
+        Me.rbGray.Location = New System.Drawing.Point(160, 52)
         Me.rbGray.Name = "rbGray"
         Me.rbGray.Size = New System.Drawing.Size(74, 19)
         Me.rbGray.TabIndex = 3
@@ -181,7 +181,7 @@ Partial Class Options
         Me.rbLeft.AccessibleDescription = "anticlockwise"
         Me.rbLeft.AutoSize = True
         Me.rbLeft.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.rbLeft.Location = New System.Drawing.Point(200, 52)
+        Me.rbLeft.Location = New System.Drawing.Point(160, 52)
         Me.rbLeft.Name = "rbLeft"
         Me.rbLeft.Size = New System.Drawing.Size(98, 19)
         Me.rbLeft.TabIndex = 3
@@ -293,7 +293,7 @@ Partial Class Options
         Me.rbHorizontal.AccessibleDescription = "side_side"
         Me.rbHorizontal.AutoSize = True
         Me.rbHorizontal.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.rbHorizontal.Location = New System.Drawing.Point(200, 50)
+        Me.rbHorizontal.Location = New System.Drawing.Point(160, 50)
         Me.rbHorizontal.Name = "rbHorizontal"
         Me.rbHorizontal.Size = New System.Drawing.Size(87, 19)
         Me.rbHorizontal.TabIndex = 2

@@ -227,8 +227,9 @@ Public Module SelfService
         Return """" & arg.Replace("""", "\""") & """"
     End Function
 
-    ' The forms join paths with "\"; the tools outside Mono need the system's separator.
-    Private Function NativePath(ByVal path As String) As String
+    ' The forms join paths with "\"; MONO_IOMAP maps them for Mono's own file calls, but GDI+ and
+    ' the tools outside Mono need the system's separator.
+    Public Function NativePath(ByVal path As String) As String
         Return path.Replace("\"c, IO.Path.DirectorySeparatorChar)
     End Function
 

@@ -68,7 +68,7 @@ Namespace TSSFL.Utility
                         g.DrawString(text, font, brush, New RectangleF(TextMargin, y, width, canvas.Height - y), sf)
                     End Using
                 End Using
-                canvas.Save(target, format)
+                SaveImage(canvas, target, format)
             End Using
         End Sub
 
@@ -116,13 +116,20 @@ Namespace TSSFL.Utility
                             End If
                         Next
                     End Using
-                    canvas.Save(target, format)
+                    SaveImage(canvas, target, format)
                 End Using
             Finally
                 For Each img As Bitmap In images
                     img.Dispose()
                 Next
             End Try
+        End Sub
+
+        ' Saved through a managed stream, so a path that Mono maps (MONO_IOMAP) lands where it should.
+        Private Shared Sub SaveImage(image As Image, target As String, format As ImageFormat)
+            Using fs As New IO.FileStream(target, IO.FileMode.Create)
+                image.Save(fs, format)
+            End Using
         End Sub
 
         ' A copy of the image in memory, so the file is not kept open.
