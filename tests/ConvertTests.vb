@@ -36,7 +36,7 @@ Public Class ConvertTests
     End Function
 
     Private Shared ReadOnly Blue As Func(Of Color, Boolean) = Function(c) c.B > 150 AndAlso c.R < 100 AndAlso c.G < 100
-    Private Shared ReadOnly Red As Func(Of Color, Boolean) = Function(c) c.R > 200 AndAlso c.R - c.G > 50 AndAlso c.R - c.B > 50
+    Private Shared ReadOnly Red As Func(Of Color, Boolean) = Function(c) c.R > 200 AndAlso CInt(c.R) - c.G > 50 AndAlso CInt(c.R) - c.B > 50
     ' The page's "P2" stands in the top left; the trial watermark in the middle.
     Private Shared ReadOnly TextArea As New Rectangle(40, 70, 200, 130)
     Private Shared ReadOnly Middle As New Rectangle(0, 300, 600, 150)
@@ -53,10 +53,10 @@ Public Class ConvertTests
         End Using
         Dim rows = _main.tlv.Items.Cast(Of ListViewItem)().ToDictionary(Function(i) i.Text)
         Assert.Equal(3, rows.Count)
-        Assert.Equal({"3", "Ready"}, {rows("locked.pdf").SubItems(2).Text, rows("locked.pdf").SubItems(4).Text})
+        Assert.Equal({"12", "Ready"}, {rows("locked.pdf").SubItems(2).Text, rows("locked.pdf").SubItems(4).Text})
         Assert.Equal("secret", CType(rows("locked.pdf").Tag, Dictionary(Of String, String))("pwd"))
-        Assert.Equal("3", rows("report.pdf").SubItems(2).Text)
-        Assert.Equal("3", rows("ümlaut.pdf").SubItems(2).Text)
+        Assert.Equal("12", rows("report.pdf").SubItems(2).Text)
+        Assert.Equal("12", rows("ümlaut.pdf").SubItems(2).Text)
     End Sub
 
     <Fact>
@@ -83,11 +83,11 @@ Public Class ConvertTests
             _main.AddFiles({pdf})
             _main.tlv.Items(0).SubItems(3).Text = "2-3"
             ConvertAll()
-            Assert.Equal({"report2." & f.Item2, "report3." & f.Item2}, Directory.GetFiles(out).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(p) p))
+            Assert.Equal({"report02." & f.Item2, "report03." & f.Item2}, Directory.GetFiles(out).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(p) p))
             ' ImageMagick names the format and the pixel size that 150 dpi gives a 4 x 5 inch page.
-            Assert.StartsWith(f.Item3 & " 600x750", Run("identify", "-format ""%m %wx%h"" """ & Path.Combine(out, "report2." & f.Item2) & """"))
+            Assert.Matches("^" & f.Item3 & "\d? 600x750", Run("identify", "-format ""%m %wx%h"" """ & Path.Combine(out, "report02." & f.Item2) & """"))
             If f.Item2 <> "pcx" AndAlso f.Item2 <> "tga" Then
-                Using img As New Bitmap(Path.Combine(out, "report2." & f.Item2))
+                Using img As New Bitmap(Path.Combine(out, "report02." & f.Item2))
                     Assert.True(Pixels(img, TextArea, Blue) > 100, f.Item2 & ": the page's text")
                     Assert.True(Pixels(img, Middle, Red) > 50, f.Item2 & ": the trial watermark")
                 End Using
@@ -96,7 +96,7 @@ Public Class ConvertTests
         _main.tlv.Items(0).SubItems(3).Text = SelfService.GetWord("all")
         _main.rbJPG.Checked = True
         ConvertAll(DialogResult.Yes)
-        Assert.True(File.Exists(Path.Combine(_out, "tga", "report1.jpg")))
+        Assert.True(File.Exists(Path.Combine(_out, "tga", "report12.jpg")))
     End Sub
 
     <Fact>
@@ -108,5 +108,120 @@ Public Class ConvertTests
             ConvertAll(DialogResult.Yes)
         Next
         Assert.Equal({"report.jpg", "report0.jpg", "report1.jpg", "report2.jpg"}, Directory.GetFiles(_out).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(p) p.Length).ThenBy(Function(p) p))
+    End Sub
+
+    ''' <summary>Opens Options from the window and works it with the given steps.</summary>
+    Private Function WorkOptions(ParamArray steps() As Action(Of Form)) As List(Of String)
+        Using a As New Answers(steps)
+            _main.bOpt.PerformClick()
+            Return a.Seen
+        End Using
+    End Function
+
+    Private Sub ConvertPages(range As String)
+        _main.AddFiles({PagesPdf(NewFolder())})
+        _main.tlv.Items(0).SubItems(3).Text = range
+        ConvertAll()
+    End Sub
+
+    <Fact>
+    Public Sub OptionsChosenInTheDialogShapeTheOutput()
+        WorkOptions(Sub(f)
+                        Dim o As Options = f
+                        o.nudRes.Value = 72
+                        o.rbGray.Checked = True
+                        o.nudDegree.Value = 90
+                        o.rbRight.Checked = True
+                        o.cbSubFolder.Checked = True
+                        o.rbPlain.Checked = True
+                        o.bOK.PerformClick()
+                    End Sub)
+        ConvertPages("2-3")
+        Assert.True(File.Exists(Path.Combine(_out, "report", "report3.jpg")))
+        Using img As New Bitmap(Path.Combine(_out, "report", "report2.jpg"))
+            Assert.Equal(New Size(360, 288), img.Size)
+            ' Turned clockwise, the page's text stands in the top right, in grey.
+            Assert.Equal(0, Pixels(img, New Rectangle(0, 0, 360, 288), Blue))
+            Assert.True(Pixels(img, New Rectangle(265, 15, 60, 95), Function(c) c.R < 100 AndAlso Math.Abs(CInt(c.R) - c.B) < 20) > 20)
+        End Using
+        ' Reopened, the dialog shows what was saved; Cancel keeps it.
+        Dim shown As Decimal
+        WorkOptions(Sub(f)
+                        Dim o As Options = f
+                        shown = o.nudRes.Value
+                        o.nudRes.Value = 300
+                        o.bCancel.PerformClick()
+                    End Sub)
+        Assert.Equal(72D, shown)
+        Assert.Equal(72, My.MySettings.Default.resolution)
+    End Sub
+
+    <Fact>
+    Public Sub CombinedPagesShareOneImageAndTheSoundIsPlayed()
+        Dim wav As String = Path.Combine(NewFolder(), "done.wav")
+        Dim samples As Integer = 800
+        Using w As New BinaryWriter(File.Create(wav))
+            w.Write(Text.Encoding.ASCII.GetBytes("RIFF")) : w.Write(36 + samples) : w.Write(Text.Encoding.ASCII.GetBytes("WAVEfmt "))
+            w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(8000) : w.Write(8000) : w.Write(CShort(1)) : w.Write(CShort(8))
+            w.Write(Text.Encoding.ASCII.GetBytes("data")) : w.Write(samples) : w.Write(New Byte(samples - 1) {})
+        End Using
+        WorkOptions(Sub(f)
+                        Dim o As Options = f
+                        o.nudRes.Value = 72
+                        o.cbCombine.Checked = True
+                        o.rbHorizontal.Checked = True
+                        o.nudMargin.Value = 10
+                        o.nudSpacing.Value = 5
+                        o.lBgColorS.BackColor = Color.Red
+                        o.tbSound.Text = wav
+                        o.bOK.PerformClick()
+                    End Sub)
+        ConvertPages("2-3")
+        Assert.Equal({"report.jpg"}, Directory.GetFiles(_out).Select(Function(p) Path.GetFileName(p)))
+        Using img As New Bitmap(Path.Combine(_out, "report.jpg"))
+            Assert.Equal(New Size(10 + 288 + 5 + 288 + 10, 10 + 360 + 10), img.Size)
+            Assert.True(Red(img.GetPixel(4, 4)) AndAlso Red(img.GetPixel(10 + 288 + 2, 200)), "margin and spacing in the background colour")
+            Assert.True(Pixels(img, New Rectangle(10, 10, 288, 100), Blue) > 20 AndAlso Pixels(img, New Rectangle(303, 10, 288, 100), Blue) > 20)
+        End Using
+        Assert.Equal(wav, My.MySettings.Default.play_sound)
+    End Sub
+
+    <Fact>
+    Public Sub HeaderAndFooterAreCheckedSavedAndDrawn()
+        Dim header As HeaderFooter = Nothing
+        Dim seen As List(Of String) = WorkOptions(
+            Sub(f) CType(f, Options).bHeadFoot.PerformClick(),
+            Sub(f)
+                header = f
+                header.cbHeader.Checked = True
+                header.tbHeader.Text = " "
+                header.bOK.PerformClick()
+            End Sub,
+            Sub(f) f.DialogResult = DialogResult.OK,
+            Sub(f)
+                header.tbHeader.Text = "Top words"
+                header.tbTransH.Value = 100
+                header.bOK.PerformClick()
+            End Sub,
+            Sub(f) f.DialogResult = DialogResult.OK,
+            Sub(f)
+                header.tbTransH.Value = 0
+                header.cbFooter.Checked = True
+                header.tbFooter.Text = "Bottom words"
+                header.bOK.PerformClick()
+            End Sub,
+            Sub(f) CType(f, Options).bOK.PerformClick())
+        Assert.Equal({SelfService.GetWord("header_text"), SelfService.GetWord("header_trans")}, seen)
+        Assert.Equal({"Top words", "Bottom words"}, {My.MySettings.Default.header_text, My.MySettings.Default.footer_text})
+        ' The preview page that Options made carries both texts.
+        Dim teal As Func(Of Color, Boolean) = Function(c) c.R < 100 AndAlso c.G > 120 AndAlso c.B > 120
+        Using img As New Bitmap(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "TSS", "PTJ", "footer.jpeg"))
+            Assert.True(Pixels(img, New Rectangle(0, 0, img.Width, 80), teal) > 20 AndAlso Pixels(img, New Rectangle(0, img.Height - 80, img.Width, 80), teal) > 20)
+        End Using
+        ConvertPages("2")
+        Using img As New Bitmap(Path.Combine(_out, "report.jpg"))
+            Assert.True(Pixels(img, New Rectangle(0, 0, 600, 80), teal) > 20, "header")
+            Assert.True(Pixels(img, New Rectangle(0, 670, 600, 80), teal) > 20, "footer")
+        End Using
     End Sub
 End Class

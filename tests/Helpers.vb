@@ -41,7 +41,7 @@ Friend Module Helpers
         Return dir
     End Function
 
-    ''' <summary>A copy of the three-page test PDF (pages "P1", "P2", "P3", 288x360 pt).</summary>
+    ''' <summary>A copy of the twelve-page test PDF (pages "P1" to "P12", 288x360 pt).</summary>
     Public Function PagesPdf(dir As String, Optional name As String = "report.pdf") As String
         Dim target As String = Path.Combine(dir, name)
         File.Copy(Path.Combine(DataDir, "pages.pdf"), target)
@@ -98,6 +98,7 @@ Friend Class Answers
     Public ReadOnly Seen As New List(Of String)
     Private ReadOnly _answers As Queue(Of Object)
     Private WithEvents _timer As New Timer With {.Interval = 100}
+    Private _quietUntil As Date
 
     Public Sub New(ParamArray answers() As Object)
         _answers = New Queue(Of Object)(answers)
@@ -105,11 +106,14 @@ Friend Class Answers
     End Sub
 
     Private Sub Tick(sender As Object, e As EventArgs) Handles _timer.Tick
+        ' After an answer the window is given time to close or to open the next one.
+        If Now < _quietUntil Then Exit Sub
         Dim top As Form = Nothing
         For Each f As Form In Application.OpenForms
-            If f.Visible AndAlso f.Modal AndAlso f.DialogResult = DialogResult.None Then top = f
+            If f.Visible AndAlso f.Modal Then top = f
         Next
         If top Is Nothing OrElse _answers.Count = 0 Then Exit Sub
+        _quietUntil = Now.AddMilliseconds(600)
         Dim answer As Object = _answers.Dequeue()
         If top.GetType().Name = "MessageBoxForm" Then
             Seen.Add(CStr(top.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(top)))
