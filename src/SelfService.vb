@@ -118,7 +118,6 @@ Public Module SelfService
         Dim w As Integer = Math.Round(Math.Abs(image.Width * Math.Cos(rad)) + Math.Abs(image.Height * Math.Sin(rad)))
         Dim h As Integer = Math.Round(Math.Abs(image.Width * Math.Sin(rad)) + Math.Abs(image.Height * Math.Cos(rad)))
         Dim turned As New Bitmap(w, h)
-        turned.SetResolution(image.HorizontalResolution, image.VerticalResolution)
         Using g As Graphics = Graphics.FromImage(turned)
             g.Clear(Color.White)
             g.TranslateTransform(w / 2, h / 2)

@@ -12,7 +12,11 @@ Friend Module Helpers
         Declarer.xd.Load(Declarer.startPath & "\langs\en.xml")
         Declarer.xeL = Declarer.xd("LANG_TEXT")
         Declarer.licenseType = String.Empty
-        My.MySettings.Default.Reset()
+        ' Every setting back to its default (Mono's Reset keeps the saved values).
+        For Each p As Configuration.SettingsProperty In My.MySettings.Default.Properties
+            Dim text As String = CStr(p.DefaultValue)
+            My.MySettings.Default(p.Name) = If(String.IsNullOrEmpty(text) AndAlso p.PropertyType IsNot GetType(String), Activator.CreateInstance(p.PropertyType), ComponentModel.TypeDescriptor.GetConverter(p.PropertyType).ConvertFromInvariantString(text))
+        Next
         My.MySettings.Default.lang = "en"
         ' No update server unless a test serves one.
         My.MySettings.Default.u_ver = "http://127.0.0.1:9/latestver.txt"
