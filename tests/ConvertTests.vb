@@ -25,18 +25,6 @@ Public Class ConvertTests
         End Using
     End Function
 
-    Private Function Pixels(img As Bitmap, area As Rectangle, test As Func(Of Color, Boolean)) As Integer
-        Dim n As Integer
-        For x As Integer = area.Left To area.Right - 1 Step 2
-            For y As Integer = area.Top To area.Bottom - 1 Step 2
-                If test(img.GetPixel(x, y)) Then n += 1
-            Next
-        Next
-        Return n
-    End Function
-
-    Private Shared ReadOnly Blue As Func(Of Color, Boolean) = Function(c) c.B > 150 AndAlso c.R < 100 AndAlso c.G < 100
-    Private Shared ReadOnly Red As Func(Of Color, Boolean) = Function(c) c.R > 200 AndAlso CInt(c.R) - c.G > 50 AndAlso CInt(c.R) - c.B > 50
     ' The page's "P2" stands in the top left; the trial watermark in the middle.
     Private Shared ReadOnly TextArea As New Rectangle(40, 70, 200, 130)
     Private Shared ReadOnly Middle As New Rectangle(0, 300, 600, 150)

@@ -61,6 +61,21 @@ Friend Module Helpers
         Return target
     End Function
 
+    ''' <summary>How many pixels of the area (every second one) pass the test.</summary>
+    Public Function Pixels(img As Bitmap, area As Rectangle, test As Func(Of Color, Boolean)) As Integer
+        Dim n As Integer
+        For x As Integer = area.Left To area.Right - 1 Step 2
+            For y As Integer = area.Top To area.Bottom - 1 Step 2
+                If test(img.GetPixel(x, y)) Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
+    Public ReadOnly Blue As Func(Of Color, Boolean) = Function(c) c.B > 150 AndAlso c.R < 100 AndAlso c.G < 100
+    ' The trial watermark's light red.
+    Public ReadOnly Red As Func(Of Color, Boolean) = Function(c) c.R > 200 AndAlso CInt(c.R) - c.G > 50 AndAlso CInt(c.R) - c.B > 50
+
     ''' <summary>Runs a program with arguments and returns what it printed.</summary>
     Public Function Run(tool As String, args As String) As String
         Dim psi As New ProcessStartInfo(tool, args) With {.UseShellExecute = False, .RedirectStandardOutput = True}

@@ -1,0 +1,60 @@
+Imports System.Reflection
+Imports System.Xml
+
+Public Class LanguageAndCommandLineTests
+    Public Sub New()
+        StartProgram()
+    End Sub
+
+    <Fact>
+    Public Sub EveryLanguageInTheMenuLoadsItsWords()
+        Dim keys As String() = Declarer.xeL.ChildNodes.Cast(Of XmlNode).Select(Function(n) n.Name).ToArray()
+        Dim main As Main = ShowMain()
+        Dim names As String() = main.cmsLangs.Items.OfType(Of ToolStripMenuItem).Select(Function(i) i.Text).Take(24).ToArray()
+        For Each name As String In names
+            Dim item As ToolStripItem = main.cmsLangs.Items.OfType(Of ToolStripMenuItem).First(Function(i) i.Text = name)
+            main.cmsLangs.GetType().GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main.cmsLangs, {New ToolStripItemClickedEventArgs(item)})
+            Dim words As New XmlDocument()
+            words.Load(Path.Combine(Declarer.startPath, "langs", My.MySettings.Default.lang & ".xml"))
+            Dim root As XmlElement = words("LANG_TEXT")
+            Assert.Equal(keys, root.ChildNodes.Cast(Of XmlNode).Select(Function(n) n.Name).ToArray())
+            Assert.Equal(root("all").InnerText.ToLower(), root("all_l").InnerText)
+            Assert.Equal(root("convert").InnerText, main.bDo.Text)
+            Assert.Equal(root("status").InnerText, main.tlv.Columns(4).Text)
+        Next
+        Assert.Equal(24, names.Distinct().Count())
+        main.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CommandLineConvertsEachPdfWithoutTheWindow()
+        Dim dir As String = NewFolder()
+        Dim home As String = NewFolder("home")
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Declarer.startPath, "App.exe") & """ """ & PagesPdf(dir, "a.pdf") & """ """ & PagesPdf(dir, "b.pdf") & """ """ & Path.Combine(dir, "none.pdf") & """") With {.UseShellExecute = False}
+        psi.EnvironmentVariables("HOME") = home
+        Using app As Process = Process.Start(psi)
+            ' The window never opens; the closing question is the only window, and Escape answers it.
+            Dim windows As String = String.Empty
+            Do Until app.HasExited OrElse app.StartTime.AddSeconds(120) < Now
+                Threading.Thread.Sleep(1000)
+                windows = Run("xdotool", "search --name ""PDF to JPG""")
+                For Each id As String In windows.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                    Assert.Equal("PDF to JPG", Run("xdotool", "getwindowname " & id).Trim())
+                    Run("xdotool", "windowfocus " & id)
+                    Run("xdotool", "key --window " & id & " Escape")
+                Next
+            Loop
+            Assert.True(app.HasExited)
+            Assert.Equal(0, app.ExitCode)
+        End Using
+        Dim files As String() = Directory.GetFiles(dir).Select(Function(p) Path.GetFileName(p)).ToArray()
+        For i As Integer = 1 To 12
+            Assert.Contains("a" & i.ToString("00") & ".jpg", files)
+            Assert.Contains("b" & i.ToString("00") & ".jpg", files)
+        Next
+        Using img As New Bitmap(Path.Combine(dir, "b07.jpg"))
+            Assert.Equal(New Size(600, 750), img.Size)
+            Assert.True(Pixels(img, New Rectangle(0, 300, 600, 150), Red) > 50, "the trial watermark")
+        End Using
+    End Sub
+End Class
