@@ -235,7 +235,7 @@ Partial Class Main
         Me.bDo.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Bold)
         Me.bDo.Location = New System.Drawing.Point(771, 448)
         Me.bDo.Name = "bDo"
-        Me.bDo.Size = New System.Drawing.Size(120, 103)
+        Me.bDo.Size = New System.Drawing.Size(150, 103)
         Me.bDo.TabIndex = 14
         Me.bDo.Text = "Convert"
         Me.bDo.UseVisualStyleBackColor = True
@@ -249,7 +249,7 @@ Partial Class Main
         Me.bOpen.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.bOpen.Location = New System.Drawing.Point(9, 9)
         Me.bOpen.Name = "bOpen"
-        Me.bOpen.Size = New System.Drawing.Size(140, 44)
+        Me.bOpen.Size = New System.Drawing.Size(190, 44)
         Me.bOpen.TabIndex = 0
         Me.bOpen.Text = "Add PDF(s)"
         Me.bOpen.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
@@ -370,7 +370,7 @@ Partial Class Main
         '
         Me.rbCustomize.AccessibleDescription = "customize"
         Me.rbCustomize.AutoSize = True
-        Me.rbCustomize.Location = New System.Drawing.Point(150, 4)
+        Me.rbCustomize.Location = New System.Drawing.Point(200, 4)
         Me.rbCustomize.Name = "rbCustomize"
         Me.rbCustomize.Size = New System.Drawing.Size(80, 19)
         Me.rbCustomize.TabIndex = 1
@@ -463,7 +463,7 @@ Partial Class Main
         Me.bRemove.AutoSize = True
         Me.bRemove.Image = Global.My.Resources.Resources.remove24
         Me.bRemove.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.bRemove.Location = New System.Drawing.Point(158, 9)
+        Me.bRemove.Location = New System.Drawing.Point(208, 9)
         Me.bRemove.Name = "bRemove"
         Me.bRemove.Size = New System.Drawing.Size(90, 44)
         Me.bRemove.TabIndex = 1
@@ -502,7 +502,7 @@ Partial Class Main
         Me.bEmpty.AutoSize = True
         Me.bEmpty.Image = Global.My.Resources.Resources.empty24
         Me.bEmpty.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.bEmpty.Location = New System.Drawing.Point(257, 9)
+        Me.bEmpty.Location = New System.Drawing.Point(307, 9)
         Me.bEmpty.Name = "bEmpty"
         Me.bEmpty.Size = New System.Drawing.Size(84, 44)
         Me.bEmpty.TabIndex = 2
@@ -543,7 +543,7 @@ Partial Class Main
         Me.bViewOutput.AutoSize = True
         Me.bViewOutput.Image = Global.My.Resources.Resources.view24
         Me.bViewOutput.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.bViewOutput.Location = New System.Drawing.Point(350, 9)
+        Me.bViewOutput.Location = New System.Drawing.Point(400, 9)
         Me.bViewOutput.Name = "bViewOutput"
         Me.bViewOutput.Size = New System.Drawing.Size(114, 44)
         Me.bViewOutput.TabIndex = 3
@@ -721,7 +721,7 @@ Partial Class Main
         '
         Me.tsmiVFS.Name = "tsmiVFS"
         Me.tsmiVFS.Size = New System.Drawing.Size(220, 22)
-        Me.tsmiVFS.Text = "0"
+        Me.tsmiVFS.Text = "183"
         Me.tsmiVFS.Visible = False
         '
         'tsmiVCU
