@@ -721,7 +721,7 @@ Partial Class Main
         '
         Me.tsmiVFS.Name = "tsmiVFS"
         Me.tsmiVFS.Size = New System.Drawing.Size(220, 22)
-        Me.tsmiVFS.Text = "183"
+        Me.tsmiVFS.Text = "180"
         Me.tsmiVFS.Visible = False
         '
         'tsmiVCU
