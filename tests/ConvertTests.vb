@@ -74,12 +74,12 @@ Public Class ConvertTests
             Assert.Equal({"report02." & f.Item2, "report03." & f.Item2}, Directory.GetFiles(out).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(p) p))
             ' ImageMagick names the format and the pixel size that 150 dpi gives a 4 x 5 inch page.
             Assert.Matches("^" & f.Item3 & "\d? 600x750", Run("identify", "-format ""%m %wx%h"" """ & Path.Combine(out, "report02." & f.Item2) & """"))
-            If f.Item2 <> "pcx" AndAlso f.Item2 <> "tga" Then
-                Using img As New Bitmap(Path.Combine(out, "report02." & f.Item2))
-                    Assert.True(Pixels(img, TextArea, Blue) > 100, f.Item2 & ": the page's text")
-                    Assert.True(Pixels(img, Middle, Red) > 50, f.Item2 & ": the trial watermark")
-                End Using
-            End If
+            Dim seen As String = Path.Combine(NewFolder(), "seen.png")
+            Run("convert", """" & Path.Combine(out, "report02." & f.Item2) & """ """ & seen & """")
+            Using img As New Bitmap(seen)
+                Assert.True(Pixels(img, TextArea, Blue) > 100, f.Item2 & ": the page's text")
+                Assert.True(Pixels(img, Middle, Red) > 50, f.Item2 & ": the trial watermark")
+            End Using
         Next
         _main.tlv.Items(0).SubItems(3).Text = SelfService.GetWord("all")
         _main.rbJPG.Checked = True
