@@ -28,7 +28,11 @@ Friend Module Helpers
     Public Function ShowMain() As Main
         Dim m As Main = My.MyProject.Forms.Main
         m.Show()
-        Pump()
+        ' Until Me_Shown has run (it sets the list's sorter): a cold start takes a while.
+        Dim limit As Date = Now.AddSeconds(30)
+        Do
+            Pump()
+        Loop Until m.tlv.ListViewItemSorter IsNot Nothing OrElse Now > limit
         Return m
     End Function
 
