@@ -34,13 +34,11 @@ Public Class LanguageAndCommandLineTests
         psi.EnvironmentVariables("HOME") = home
         Using app As Process = Process.Start(psi)
             ' The window never opens; the closing question is the only window, and Escape answers it.
-            Dim windows As String = String.Empty
+            ' The key is sent to that window alone (no focus change), so none reaches this process.
             Do Until app.HasExited OrElse app.StartTime.AddSeconds(120) < Now
-                Threading.Thread.Sleep(1000)
-                windows = Run("xdotool", "search --name ""PDF to JPG""")
-                For Each id As String In windows.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                Threading.Thread.Sleep(2000)
+                For Each id As String In Run("xdotool", "search --onlyvisible --name ""^PDF to JPG""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
                     Assert.Equal("PDF to JPG", Run("xdotool", "getwindowname " & id).Trim())
-                    Run("xdotool", "windowfocus " & id)
                     Run("xdotool", "key --window " & id & " Escape")
                 Next
             Loop
