@@ -207,12 +207,8 @@ Public Module SelfService
                     IO.File.Move(rendered, target)
                 Case 6, 7
                     ' Convert draws the trial watermark only on the formats that GDI+ writes, so
-                    ' these two get it here.
-                    If licenseType.Length < 1 Then
-                        TImage.AddWatermarkText(rendered, rendered & ".png", ImageFormat.Png, "Converted by PDF to JPG" & vbCrLf & vbCrLf & My.Settings.u_home_clean, "Arial", 29, False, False, False, TImage.WatermarkPosition.MiddleCenter, Color.Red, 99)
-                        IO.File.Delete(rendered)
-                        rendered &= ".png"
-                    End If
+                    ' these two get it here (AddWatermarkText reads the page before it writes).
+                    If licenseType.Length < 1 Then TImage.AddWatermarkText(rendered, rendered, ImageFormat.Png, "Converted by PDF to JPG" & vbCrLf & vbCrLf & My.Settings.u_home_clean, "Arial", 29, False, False, False, TImage.WatermarkPosition.MiddleCenter, Color.Red, 99)
                     RunTool("convert", Quote(rendered) & " " & Quote(target), output)
                     IO.File.Delete(rendered)
                 Case Else
