@@ -125,11 +125,11 @@ Namespace TSSFL.Utility
             End Try
         End Sub
 
-        ' Saved through a managed stream, so a path that Mono maps (MONO_IOMAP) lands where it should.
+        ' The program's paths use "\", which GDI+ outside Windows does not map. GDI+ writes the file itself:
+        ' a managed stream would meet Mono's share check, which empties the file first and then fails
+        ' while a PictureBox is still reading it (HeaderFooter's preview).
         Private Shared Sub SaveImage(image As Image, target As String, format As ImageFormat)
-            Using fs As New IO.FileStream(target, IO.FileMode.Create)
-                image.Save(fs, format)
-            End Using
+            image.Save(target.Replace("\"c, IO.Path.DirectorySeparatorChar), format)
         End Sub
 
         ' A copy of the image in memory, so the file is not kept open.
