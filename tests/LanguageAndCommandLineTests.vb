@@ -30,7 +30,7 @@ Public Class LanguageAndCommandLineTests
     Public Sub CommandLineConvertsEachPdfWithoutTheWindow()
         Dim dir As String = NewFolder()
         Dim home As String = NewFolder("home")
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Declarer.startPath, "App.exe") & """ """ & PagesPdf(dir, "a.pdf") & """ """ & PagesPdf(dir, "b.pdf") & """ """ & Path.Combine(dir, "none.pdf") & """") With {.UseShellExecute = False}
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Declarer.startPath, "App.exe") & """ """ & PagesPdf(dir, "a.pdf") & """ """ & PagesPdf(dir, "b.pdf") & """ """ & Path.Combine(dir, "none.pdf") & """") With {.UseShellExecute = False, .RedirectStandardError = True}
         psi.EnvironmentVariables("HOME") = home
         Using app As Process = Process.Start(psi)
             ' The window never opens; the closing question is the only window, and Escape answers it.
@@ -43,7 +43,7 @@ Public Class LanguageAndCommandLineTests
                 Next
             Loop
             Assert.True(app.HasExited)
-            Assert.Equal(0, app.ExitCode)
+            Assert.True(app.ExitCode = 0, app.StandardError.ReadToEnd())
         End Using
         Dim files As String() = Directory.GetFiles(dir).Select(Function(p) Path.GetFileName(p)).ToArray()
         For i As Integer = 1 To 12
