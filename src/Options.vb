@@ -116,8 +116,7 @@ Public Class Options
         If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' HeaderFooter draws its preview on preview.jpeg in this folder; a blank white page
-        ' stands in when there is none. It is written through a FileStream, so the path goes
-        ' the same way as File.Exists above (Bitmap.Save(path) hands the path to GDI+ as is).
+        ' stands in when there is none.
         Dim dir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\TSS\PTJ"
         IO.Directory.CreateDirectory(dir)
         If Not IO.File.Exists(dir & "\preview.jpeg") Then
@@ -125,9 +124,7 @@ Public Class Options
                 Using g As Graphics = Graphics.FromImage(bmp)
                     g.Clear(Color.White)
                 End Using
-                Using fs As IO.FileStream = IO.File.Create(dir & "\preview.jpeg")
-                    bmp.Save(fs, Imaging.ImageFormat.Jpeg)
-                End Using
+                bmp.Save(NativePath(dir & "\preview.jpeg"), Imaging.ImageFormat.Jpeg)
             End Using
         End If
         HeaderFooter.ShowDialog(Me)
