@@ -90,6 +90,10 @@ Partial Class Main
         Me.tDS = New System.Windows.Forms.Timer(Me.components)
         Me.tLK = New System.Windows.Forms.Timer(Me.components)
         Me.tCU = New System.Windows.Forms.Timer(Me.components)
+        ' Mono's ContextMenuStrip(container) leaves the menu out of the container, where LoadLangText finds it.
+        Me.components.Add(Me.cms)
+        Me.components.Add(Me.cmsHelp)
+        Me.components.Add(Me.cmsLicense)
         Me.cms.SuspendLayout()
         Me.gbOpt.SuspendLayout()
         Me.pPath.SuspendLayout()

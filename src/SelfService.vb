@@ -153,6 +153,7 @@ Public Module SelfService
 
     Public Sub ReloadInterfacesWithLang()
         Main.LoadLangText()
+        DisplayLicense(Main)
     End Sub
 
     ''' <summary>Converts the PDFs named on the command line with the saved options, then ends.</summary>

@@ -21,6 +21,9 @@ Public Class LanguageAndCommandLineTests
             Assert.Equal(root("all").InnerText.ToLower(), root("all_l").InnerText)
             Assert.Equal(root("convert").InnerText, main.bDo.Text)
             Assert.Equal(root("status").InnerText, main.tlv.Columns(4).Text)
+            ' The Help, Licence and list menus and the title follow too.
+            Assert.Equal({root("help").InnerText, root("buy_now").InnerText, root("add_pdf").InnerText}, {main.tsmiHHelp.Text, main.tsmiLBuy.Text, main.tsmiAdd.Text})
+            Assert.EndsWith(root("trial_version").InnerText, main.Text)
         Next
         Assert.Equal(24, names.Distinct().Count())
         main.Close()
@@ -54,5 +57,11 @@ Public Class LanguageAndCommandLineTests
             Assert.Equal(New Size(600, 750), img.Size)
             Assert.True(Pixels(img, New Rectangle(0, 300, 600, 150), Red) > 50, "the trial watermark")
         End Using
+        ' Settings still at their defaults are saved with their values, not empty.
+        Dim config As New XmlDocument()
+        config.Load(Directory.GetFiles(home, "user.config", SearchOption.AllDirectories).Single())
+        For Each name As String In {"u_order", "u_ver", "u_help", "u_home_clean"}
+            Assert.Equal(CStr(My.MySettings.Default.Properties(name).DefaultValue), config.SelectSingleNode("//setting[@name='" & name & "']/value").InnerText)
+        Next
     End Sub
 End Class
