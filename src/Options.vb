@@ -127,7 +127,9 @@ Public Class Options
                 bmp.Save(NativePath(dir & "\preview.jpeg"), Imaging.ImageFormat.Jpeg)
             End Using
         End If
+        ' HeaderFooter lays its labels out from where they stand: each opening takes a fresh form.
         HeaderFooter.ShowDialog(Me)
+        HeaderFooter.Dispose()
     End Sub
 
 End Class

@@ -177,10 +177,20 @@ Public Class ConvertTests
     <Fact>
     Public Sub HeaderAndFooterAreCheckedSavedAndDrawn()
         Dim header As HeaderFooter = Nothing
+        ' Each opening lays the dialog out the same, and a reopening shows what was saved.
+        Dim lefts As New List(Of Integer), texts As New List(Of String)
+        Dim reopen As Action(Of Form) = Sub(f) CType(f, Options).bHeadFoot.PerformClick()
+        Dim look As Action(Of Form) = Sub(f)
+                                          Dim h As HeaderFooter = f
+                                          lefts.Add(h.lText.Left)
+                                          texts.Add(h.tbHeader.Text & "|" & h.tbFooter.Text)
+                                          h.bCancel.PerformClick()
+                                      End Sub
         Dim seen As List(Of String) = WorkOptions(
             Sub(f) CType(f, Options).bHeadFoot.PerformClick(),
             Sub(f)
                 header = f
+                lefts.Add(header.lText.Left)
                 header.cbHeader.Checked = True
                 header.tbHeader.Text = " "
                 header.bOK.PerformClick()
@@ -198,8 +208,11 @@ Public Class ConvertTests
                 header.tbFooter.Text = "Bottom words"
                 header.bOK.PerformClick()
             End Sub,
+            reopen, look, reopen, look,
             Sub(f) CType(f, Options).bOK.PerformClick())
         Assert.Equal({SelfService.GetWord("header_text"), SelfService.GetWord("header_trans")}, seen)
+        Assert.Equal({lefts(0), lefts(0), lefts(0)}, lefts)
+        Assert.Equal({"Top words|Bottom words", "Top words|Bottom words"}, texts)
         Assert.Equal({"Top words", "Bottom words"}, {My.MySettings.Default.header_text, My.MySettings.Default.footer_text})
         ' The preview page that Options made carries both texts.
         Dim teal As Func(Of Color, Boolean) = Function(c) c.R < 100 AndAlso c.G > 120 AndAlso c.B > 120
