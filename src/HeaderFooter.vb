@@ -420,13 +420,13 @@ Public Class HeaderFooter
         If Me.lColorL.Width > iSplit Then iSplit = Me.lColorL.Width
         If Me.lTransH.Width > iSplit Then iSplit = Me.lTransH.Width
         Me.lText.Left = Me.lText.Left + iSplit - Me.lText.Width
-        Me.lFont.Left = Me.lText.Left + iSplit - Me.lFont.Width
-        Me.lSize.Left = Me.lText.Left + iSplit - Me.lSize.Width
-        Me.lPos.Left = Me.lText.Left + iSplit - Me.lPos.Width
-        Me.lColorL.Left = Me.lText.Left + iSplit - Me.lColorL.Width
-        Me.lTransH.Left = Me.lText.Left + iSplit - Me.lTransH.Width
+        Me.lFont.Left = Me.lText.Left + Me.lText.Width - Me.lFont.Width
+        Me.lSize.Left = Me.lText.Left + Me.lText.Width - Me.lSize.Width
+        Me.lPos.Left = Me.lText.Left + Me.lText.Width - Me.lPos.Width
+        Me.lColorL.Left = Me.lText.Left + Me.lText.Width - Me.lColorL.Width
+        Me.lTransH.Left = Me.lText.Left + Me.lText.Width - Me.lTransH.Width
 
-        Me.tbHeader.Left = Me.lText.Left + 9 + iSplit
+        Me.tbHeader.Left = Me.lText.Left + Me.lText.Width + 9
         Me.cbFontNameH.Left = Me.tbHeader.Left
         Me.cbSizeH.Left = Me.tbHeader.Left
         Me.cbPosH.Left = Me.tbHeader.Left

@@ -165,8 +165,8 @@ Partial Public Class Main
                                                 ' merges it back over currDir with overwrite, so the
                                                 ' same file names pass to the next stage. GetFiles
                                                 ' lists only files, so the temporary subfolder is
-                                                ' never processed itself. Errors are swallowed, and
-                                                ' later stages go on with whatever files are left.
+                                                ' never processed itself. An error in a stage ends
+                                                ' the item, and the outer Catch marks it as an error.
                                                 FileIO.FileSystem.CreateDirectory(currDir.FullName & "\headertmp")
                                                 For Each f As IO.FileInfo In currDir.GetFiles
                                                     ' Transparency is a percentage mapped to alpha, e.g.
@@ -176,6 +176,7 @@ Partial Public Class Main
                                                 Next
                                                 FileIO.FileSystem.MoveDirectory(currDir.FullName & "\headertmp", currDir.FullName, True)
                                             Catch ex As Exception
+                                                Throw
                                             End Try
                                         End If
                                         If .use_footer Then
@@ -195,6 +196,7 @@ Partial Public Class Main
                                                 Next
                                                 FileIO.FileSystem.MoveDirectory(currDir.FullName & "\footertmp", currDir.FullName, True)
                                             Catch ex As Exception
+                                                Throw
                                             End Try
                                         End If
                                     End If
@@ -215,6 +217,7 @@ Partial Public Class Main
                                         Next
                                         FileIO.FileSystem.MoveDirectory(currDir.FullName & "\rotatetmp", currDir.FullName, True)
                                     Catch ex As Exception
+                                        Throw
                                     End Try
                                 End If
                             End If
@@ -247,6 +250,7 @@ Partial Public Class Main
                                     Next
                                     Kill(currDir.FullName & "\*.jpg")
                                 Catch ex As Exception
+                                    Throw
                                 End Try
                             End If
 
@@ -291,10 +295,12 @@ Partial Public Class Main
                                             Next
                                         End If
                                         ' Only files are deleted here, so the combinetmp subfolder
-                                        ' survives and is then merged back over currDir.
-                                        Kill(currDir.FullName & "\*")
+                                        ' survives and is then merged back over currDir. Kill throws
+                                        ' when no file matches, as when every image was moved alone.
+                                        If currDir.GetFiles.Length > 0 Then Kill(currDir.FullName & "\*")
                                         FileIO.FileSystem.MoveDirectory(currDir.FullName & "\combinetmp", currDir.FullName, True)
                                     Catch ex As Exception
+                                        Throw
                                     End Try
                                 End If
                             End If

@@ -84,7 +84,7 @@ Partial Public Class Main
 		Dim lvi As ListViewItem, file As Dictionary(Of String, String)
 		For Each lvi In tlv.Items
 			' Each item's Tag must be a dictionary with "pages" and "result" keys. Subitems 2 to 4
-			' are page count, status and result.
+			' are page count, page range and status.
 			file = DirectCast(lvi.Tag, Dictionary(Of String, String))
 			If file("pages").Length > 0 Then lvi.SubItems(3).Text = SelfService.GetWord(file("pages"))
 			If file("result").Length > 0 Then lvi.SubItems(4).Text = SelfService.GetWord(file("result"))

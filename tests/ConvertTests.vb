@@ -172,6 +172,11 @@ Public Class ConvertTests
             Assert.True(Pixels(img, New Rectangle(10, 10, 288, 100), Blue) > 20 AndAlso Pixels(img, New Rectangle(303, 10, 288, 100), Blue) > 20)
         End Using
         Assert.Equal(wav, My.MySettings.Default.play_sound)
+        ' One page an image moves each page alone, and every page still reaches the folder.
+        _main.bEmpty.PerformClick()
+        My.MySettings.Default.com_images_num = 1
+        ConvertPages("2-3")
+        Assert.Equal({"report.jpg", "report01.jpg", "report02.jpg"}, Directory.GetFiles(_out).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(p) p))
     End Sub
 
     <Fact>
