@@ -8,7 +8,7 @@ Public Class HeaderFooter
     Private Sub LoadSettings()
         ' Outside a path matching "*Debug" (case-sensitive), each failing statement here is
         ' skipped and the next one runs. The same guard opens every handler in this class.
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         Dim s As My.MySettings = My.MySettings.Default
         cbHeader.Checked = s.use_header
@@ -97,7 +97,7 @@ Public Class HeaderFooter
     End Sub
 
     Private Sub Me_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' These paths must be set before LoadSettings, because assigning control values there
         ' raises GetPreview, which reads and writes these files.
@@ -121,7 +121,7 @@ Public Class HeaderFooter
     End Sub
 
     Private Sub SelectColor(sender As Object, e As System.EventArgs) Handles lColorSH.Click, lColorSF.Click
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         Dim clrDlg As New ColorDialog
         If clrDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -137,7 +137,7 @@ Public Class HeaderFooter
     End Sub
 
     Private Sub tbTrans_Scroll(sender As Object, e As System.EventArgs) Handles tbTransH.Scroll, tbTransF.Scroll
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         Select Case DirectCast(sender, Control).Name
             Case tbTransH.Name
@@ -150,7 +150,7 @@ Public Class HeaderFooter
     End Sub
 
     Private Sub EnableDisable(sender As Object, e As System.EventArgs) Handles cbHeader.CheckedChanged, cbFooter.CheckedChanged
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         Select Case DirectCast(sender, Control).Name
             Case cbHeader.Name
@@ -162,7 +162,7 @@ Public Class HeaderFooter
 
 
     Private Function SaveSettings() As Boolean
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         If Me.cbHeader.Checked Then
             ' Exit Function returns False, so bOK_Click keeps the dialog open and focus moves to
@@ -236,14 +236,14 @@ Public Class HeaderFooter
     End Function
 
     Private Sub bOK_Click(sender As System.Object, e As System.EventArgs) Handles bOK.Click
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' bOK has no DialogResult, so the form is closed here, and only after a successful save.
         If Me.SaveSettings Then Me.Close()
     End Sub
 
     Private Sub bReset_Click(sender As System.Object, e As System.EventArgs) Handles bReset.Click
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' The controls return to their defaults without saving. Cancel afterwards leaves the
         ' stored settings as they were.
@@ -275,20 +275,20 @@ Public Class HeaderFooter
     End Sub
 
     Private Sub bFull_Click(sender As System.Object, e As System.EventArgs) Handles bFull.Click
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' Opens whichever file the preview currently shows.
         TFile.ExecFileFolder(Me.pbPreview.ImageLocation, AppWinStyle.NormalFocus)
     End Sub
 
     Private Sub pbPreview_Click(sender As System.Object, e As System.EventArgs) Handles pbPreview.DoubleClick
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         Me.bFull.PerformClick()
     End Sub
 
     Private Sub Preview()
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' The same variable serves both passes. The footer pass overwrites the header's position.
         Dim wmPos As TImage.WatermarkPosition
@@ -364,13 +364,13 @@ Public Class HeaderFooter
     ''' handled by EnableDisable.
     ''' </summary>
     Private Sub GetPreview(sender As System.Object, e As System.EventArgs) Handles cbHeader.CheckedChanged, cbFooter.CheckedChanged, tbTransH.Scroll, tbTransF.Scroll, tbHeader.TextChanged, tbFooter.TextChanged, cbFontNameH.SelectedIndexChanged, cbFontNameF.SelectedIndexChanged, cbSizeH.SelectedIndexChanged, cbSizeF.SelectedIndexChanged, cbBoldH.CheckedChanged, cbBoldF.CheckedChanged, cbItalicH.CheckedChanged, cbItalicF.CheckedChanged, cbUnderF.CheckedChanged, cbPosF.SelectedIndexChanged, cbUnderH.CheckedChanged, cbPosH.SelectedIndexChanged, lColorSH.BackColorChanged, lColorSF.BackColorChanged
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         Preview()
     End Sub
 
     Private Sub LoadLangText()
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' Control texts are looked up by the key held in AccessibleDescription. AccessibleName
         ' holds a tooltip key.
@@ -478,7 +478,7 @@ Public Class HeaderFooter
     End Sub
 
     Private Sub llGetCodeH_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llGetCodeH.LinkClicked, llGetCodeF.LinkClicked
-        If Not LikeOperator.LikeString(Declarer.startPath, "*Debug", CompareMethod.Binary) Then On Error Resume Next
+        If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' The copied code is the signed ARGB integer in decimal, the same form as the stored
         ' setting.

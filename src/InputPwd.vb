@@ -1,15 +1,13 @@
 Public Class InputPwd
     Private Sub Me_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If startPath Like "*Debug" Then
-        Else
+        If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If
         Me.Dispose()
     End Sub
 
     Private Sub bOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bOK.Click
-        If startPath Like "*Debug" Then
-        Else
+        If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If
         Dim item As ListViewItem = Main.tlv.SelectedItems(0)
@@ -33,8 +31,7 @@ Public Class InputPwd
     End Sub
 
     Private Sub LoadLangText()
-        If startPath Like "*Debug" Then
-        Else
+        If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If
         Me.Text = SelfService.GetWord("need_pass")
@@ -54,8 +51,7 @@ Public Class InputPwd
     End Sub
 
     Private Sub Me_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        If startPath Like "*Debug" Then
-        Else
+        If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If
         LoadLangText()
