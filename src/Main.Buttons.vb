@@ -1,8 +1,6 @@
 Imports TSSFL.Utility
 
 Partial Public Class Main
-    Inherits System.Windows.Forms.Form
-
     Private Sub Buttons_Click(sender As Object, e As System.EventArgs) Handles bOpen.Click, bRemove.Click, bLicense.Click, bHelp.Click, bEmpty.Click, bOpenResult.Click, bOpenPDF.Click, bViewOutput.Click, bLang.Click, llOpen.LinkClicked, llSelPath.LinkClicked, llReset.Click, llOpt.Click, bOpt.Click
         ' Errors are swallowed unless the start path ends in "Debug". On Error is scoped to one
         ' procedure, so every handler repeats this line.

@@ -9,9 +9,6 @@ Imports TSSFL.UIControl
 Imports TSSFL.Security
 
 Partial Public Class Main
-    Inherits System.Windows.Forms.Form
-
-#Region " REGION: Code"
 
     Friend Sub Convert()
         Dim doed As Boolean = False
@@ -487,5 +484,4 @@ Partial Public Class Main
             End Select
         End If
     End Sub
-#End Region
 End Class

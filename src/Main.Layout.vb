@@ -5,11 +5,6 @@ Imports TSSFL.CtlControls
 Imports TSSFL.UIControl
 
 Partial Public Class Main
-	Inherits System.Windows.Forms.Form
-
-#Region "Attriutes"
-#End Region
-
 
 	Public Sub LoadLangText()
 		' Outside a start path ending in Debug, any runtime error skips to the next statement, so

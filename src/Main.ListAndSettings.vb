@@ -2,7 +2,6 @@ Imports TSSFL.Utility
 Imports TSSFL.UIControl
 
 Partial Public Class Main
-    Inherits Form
 
 #Region "是否開工"
 
