@@ -11,10 +11,10 @@ Imports TSSFL.Security
 Partial Public Class Main
 
     Friend Sub Convert()
-        Dim doed As Boolean = False
+        Dim converted As Boolean = False
         Dim tmpFolder As String = String.Empty
         Dim outFolder As String = String.Empty
-        Dim o As Dictionary(Of String, String)
+        Dim tags As Dictionary(Of String, String)
 
         Dim i As Integer = 1
         ' All controls are disabled and the form is made non-resizable for the duration of the
@@ -41,17 +41,17 @@ Partial Public Class Main
             ' The bar grows in proportion to i, e.g. width 400 with 5 items at i = 2 gives 160. i
             ' advances only for items that reach conversion.
             lProgText.Width = pProgress.Width / tlv.Items.Count * i
-            o = lvi.Tag
+            tags = lvi.Tag
             If Not FileIO.FileSystem.FileExists(lvi.ToolTipText) Then
                 lvi.SubItems(4).Text = SelfService.GetWord("no_exist")
-                o("result") = "no_exist"
+                tags("result") = "no_exist"
                 lvi.SubItems(4).ForeColor = Color.Red
             Else
                 If lvi.SubItems(4).Text <> SelfService.GetWord("need_pass") Then
                     ' Items whose status is one of the listed words are always converted. Items
                     ' already showing an output name are converted again only when _convertAgain
                     ' is not No.
-                    Dim stillWant As Boolean = (Utility.General.InStrings(lvi.SubItems(4).Text, (New String() {SelfService.GetWord("need_pass"), SelfService.GetWord("ready"), SelfService.GetWord("no_exist"), SelfService.GetWord("error")}))) OrElse (Me._convertAgain <> MsgBoxResult.No)
+                    Dim stillWant As Boolean = Utility.General.InStrings(lvi.SubItems(4).Text, {SelfService.GetWord("need_pass"), SelfService.GetWord("ready"), SelfService.GetWord("no_exist"), SelfService.GetWord("error")}) OrElse _convertAgain <> MsgBoxResult.No
 
                     If stillWant Then
                         tmpFolder = String.Empty
@@ -88,31 +88,32 @@ Partial Public Class Main
                         End If
 
 
-                        ' gdf is the format code handed to ExportIMG and gif is the format used by
-                        ' the later re-save steps. GIF shares the JPEG code. PCX and TGA leave gif
-                        ' unset, which is why every stage that saves with gif is skipped for them.
-                        Dim gdf As Integer
-                        Dim gif As ImageFormat
+                        ' exportFormat is the format code handed to ExportIMG and imgFormat is the
+                        ' format used by the later re-save steps. GIF shares the JPEG code. PCX and
+                        ' TGA leave imgFormat unset, which is why every stage that saves with
+                        ' imgFormat is skipped for them.
+                        Dim exportFormat As Integer
+                        Dim imgFormat As ImageFormat
                         Select Case True
                             Case rbJPG.Checked
-                                gdf = 2
-                                gif = ImageFormat.Jpeg
+                                exportFormat = 2
+                                imgFormat = ImageFormat.Jpeg
                             Case rbBMP.Checked
-                                gdf = 1
-                                gif = ImageFormat.Bmp
+                                exportFormat = 1
+                                imgFormat = ImageFormat.Bmp
                             Case rbTIF.Checked
-                                gdf = 3
-                                gif = ImageFormat.Tiff
+                                exportFormat = 3
+                                imgFormat = ImageFormat.Tiff
                             Case rbPNG.Checked
-                                gdf = 4
-                                gif = ImageFormat.Png
+                                exportFormat = 4
+                                imgFormat = ImageFormat.Png
                             Case rbGIF.Checked
-                                gdf = 2
-                                gif = ImageFormat.Jpeg
+                                exportFormat = 2
+                                imgFormat = ImageFormat.Jpeg
                             Case rbPCX.Checked
-                                gdf = 6
+                                exportFormat = 6
                             Case rbTGA.Checked
-                                gdf = 7
+                                exportFormat = 7
                         End Select
                         Dim wPos As TImage.WatermarkPosition
                         Try
@@ -121,8 +122,8 @@ Partial Public Class Main
                             Dim out_path As String = String.Empty
                             ' A non-empty tmp_path in the item's tag is read instead of the source
                             ' PDF.
-                            If o("tmp_path").Length > 0 Then
-                                tmp_pdf = o("tmp_path")
+                            If tags("tmp_path").Length > 0 Then
+                                tmp_pdf = tags("tmp_path")
                             Else
                                 tmp_pdf = lvi.ToolTipText
                             End If
@@ -132,17 +133,17 @@ Partial Public Class Main
                                 out_path = outFolder
                             End If
 
-                            Dim idoc As Integer = SelfService.OpenPDF(tmp_pdf, o.Item("pwd"))
+                            Dim idoc As Integer = SelfService.OpenPDF(tmp_pdf, tags.Item("pwd"))
                             ' Colour depth is 24 when the color setting is "T", and 8 otherwise.
                             ' Pages are written into out_path\ptjtmp, which is the folder currDir
                             ' points at next.
-                            SelfService.ExportIMG(idoc, out_path + "\ptjtmp", "", gdf, My.Settings.resolution, IIf(My.Settings.color = "T", 24, 8), fromP, toP, 0)
+                            SelfService.ExportIMG(idoc, out_path + "\ptjtmp", "", exportFormat, My.Settings.resolution, IIf(My.Settings.color = "T", 24, 8), fromP, toP, 0)
                             SelfService.ClosePDF(idoc)
 
-                            Dim currDir As IO.DirectoryInfo = New IO.DirectoryInfo(IIf(tmpFolder.Length > 0, tmpFolder, outFolder).ToString & "\ptjtmp")
+                            Dim currDir As IO.DirectoryInfo = New IO.DirectoryInfo(out_path & "\ptjtmp")
 
 
-                            ' Skipped for PCX and TGA because gif is Nothing for those formats.
+                            ' Skipped for PCX and TGA because imgFormat is Nothing for those formats.
                             If Not rbPCX.Checked AndAlso Not rbTGA.Checked Then
                                 With My.Settings
                                     If .use_header OrElse .use_footer Then
@@ -169,7 +170,7 @@ Partial Public Class Main
                                                     ' Transparency is a percentage mapped to alpha, e.g.
                                                     ' header_trans 40 gives 255 - 102 = 153, and 100
                                                     ' gives 0.
-                                                    TImage.AddWatermarkText(f.FullName, currDir.FullName & "\headertmp\" & f.Name, gif, .header_text, .header_fn, .header_fs, .header_bold, .header_italic, .header_under, wPos, Color.FromArgb(.header_color), 255 - .header_trans * 2.55)
+                                                    TImage.AddWatermarkText(f.FullName, currDir.FullName & "\headertmp\" & f.Name, imgFormat, .header_text, .header_fn, .header_fs, .header_bold, .header_italic, .header_under, wPos, Color.FromArgb(.header_color), 255 - .header_trans * 2.55)
                                                 Next
                                                 FileIO.FileSystem.MoveDirectory(currDir.FullName & "\headertmp", currDir.FullName, True)
                                             Catch ex As Exception
@@ -189,7 +190,7 @@ Partial Public Class Main
                                             Try
                                                 FileIO.FileSystem.CreateDirectory(currDir.FullName & "\footertmp")
                                                 For Each f As IO.FileInfo In currDir.GetFiles
-                                                    TImage.AddWatermarkText(f.FullName, currDir.FullName & "\footertmp\" & f.Name, gif, .footer_text, .footer_fn, .footer_fs, .footer_bold, .footer_italic, .footer_under, wPos, Color.FromArgb(.footer_color), 255 - .footer_trans * 2.55)
+                                                    TImage.AddWatermarkText(f.FullName, currDir.FullName & "\footertmp\" & f.Name, imgFormat, .footer_text, .footer_fn, .footer_fs, .footer_bold, .footer_italic, .footer_under, wPos, Color.FromArgb(.footer_color), 255 - .footer_trans * 2.55)
                                                 Next
                                                 FileIO.FileSystem.MoveDirectory(currDir.FullName & "\footertmp", currDir.FullName, True)
                                             Catch ex As Exception
@@ -210,7 +211,7 @@ Partial Public Class Main
                                             ' rotated copies go to rotatetmp instead of being
                                             ' saved in place. The angle is negated when direction
                                             ' is "L".
-                                            SelfService.Rotate(Image.FromFile(NativePath(f.FullName)), IIf(My.Settings.direction = "L", -(My.Settings.rotate), My.Settings.rotate)).Save(NativePath(currDir.FullName & "\rotatetmp" & "\" & f.Name), gif)
+                                            SelfService.Rotate(Image.FromFile(NativePath(f.FullName)), IIf(My.Settings.direction = "L", -(My.Settings.rotate), My.Settings.rotate)).Save(NativePath(currDir.FullName & "\rotatetmp" & "\" & f.Name), imgFormat)
                                         Next
                                         FileIO.FileSystem.MoveDirectory(currDir.FullName & "\rotatetmp", currDir.FullName, True)
                                     Catch ex As Exception
@@ -226,7 +227,7 @@ Partial Public Class Main
                                         FileIO.FileSystem.CreateDirectory(currDir.FullName & "\watertmp")
                                         For Each f As IO.FileInfo In currDir.GetFiles
                                             '   to unregistered version, but if in trial, it is not for free!
-                                            TImage.AddWatermarkText(f.FullName, currDir.FullName & "\watertmp" & "\" & f.Name, gif, "Converted by PDF to JPG" & vbCrLf & vbCrLf & My.Settings.u_home_clean, "Arial", 29, False, False, False, TImage.WatermarkPosition.MiddleCenter, Color.Red, 99)
+                                            TImage.AddWatermarkText(f.FullName, currDir.FullName & "\watertmp" & "\" & f.Name, imgFormat, "Converted by PDF to JPG" & vbCrLf & vbCrLf & My.Settings.u_home_clean, "Arial", 29, False, False, False, TImage.WatermarkPosition.MiddleCenter, Color.Red, 99)
                                         Next
                                         FileIO.FileSystem.MoveDirectory(currDir.FullName & "\watertmp", currDir.FullName, True)
                                     Catch ex As Exception
@@ -256,37 +257,37 @@ Partial Public Class Main
                                     Try
                                         FileIO.FileSystem.CreateDirectory(currDir.FullName & "\combinetmp")
 
-                                        Dim strSearch As List(Of String)
-                                        Dim alf As New List(Of String)
+                                        Dim group As List(Of String)
+                                        Dim allFiles As New List(Of String)
                                         For Each f As IO.FileInfo In currDir.GetFiles()
-                                            alf.Add(f.FullName)
+                                            allFiles.Add(f.FullName)
                                         Next
                                         ' Sorting the full paths fixes the page order inside each
                                         ' combined image.
-                                        alf.Sort()
+                                        allFiles.Sort()
 
                                         ' With com_images_num 0, or at least the file count, all
                                         ' images go into one "00001" file. Otherwise they are
                                         ' grouped. For example, 7 files with com_images_num 3 give
                                         ' k = 0, 3, 6 and groups of 3, 3 and 1.
-                                        If My.Settings.com_images_num = 0 OrElse My.Settings.com_images_num >= alf.Count Then
-                                            TImage.CombineImages(alf, My.Settings.com_direction, currDir.FullName & "\combinetmp\00001" & IO.Path.GetExtension(alf(0)), IIf(rbGIF.Checked, ImageFormat.Gif, gif), Color.FromArgb(My.Settings.com_bgcolor), My.Settings.com_margin, My.Settings.com_spacing)
+                                        If My.Settings.com_images_num = 0 OrElse My.Settings.com_images_num >= allFiles.Count Then
+                                            TImage.CombineImages(allFiles, My.Settings.com_direction, currDir.FullName & "\combinetmp\00001" & IO.Path.GetExtension(allFiles(0)), IIf(rbGIF.Checked, ImageFormat.Gif, imgFormat), Color.FromArgb(My.Settings.com_bgcolor), My.Settings.com_margin, My.Settings.com_spacing)
                                         Else
-                                            Dim max As Integer = alf.Count - 1
+                                            Dim max As Integer = allFiles.Count - 1
                                             Dim j As Integer = 1
                                             For k As Integer = 0 To max Step My.Settings.com_images_num
                                                 If k + My.Settings.com_images_num > max Then
-                                                    strSearch = alf.GetRange(k, max + 1 - k)
+                                                    group = allFiles.GetRange(k, max + 1 - k)
                                                 Else
-                                                    strSearch = alf.GetRange(k, My.Settings.com_images_num)
+                                                    group = allFiles.GetRange(k, My.Settings.com_images_num)
                                                 End If
                                                 ' A lone leftover image is moved as it is rather
                                                 ' than combined. It still gets the next "0000"+j
                                                 ' name, so j = 12 gives "000012".
-                                                If strSearch.Count = 1 Then
-                                                    Rename(strSearch(0), currDir.FullName & "\combinetmp\" & "0000" & j.ToString & IO.Path.GetExtension(alf(0)))
+                                                If group.Count = 1 Then
+                                                    Rename(group(0), currDir.FullName & "\combinetmp\" & "0000" & j.ToString & IO.Path.GetExtension(allFiles(0)))
                                                 Else
-                                                    TImage.CombineImages(strSearch, My.Settings.com_direction, currDir.FullName & "\combinetmp\" & "0000" & j.ToString & IO.Path.GetExtension(alf(0)), IIf(rbGIF.Checked, ImageFormat.Gif, gif), Color.FromArgb(My.Settings.com_bgcolor), My.Settings.com_margin, My.Settings.com_spacing)
+                                                    TImage.CombineImages(group, My.Settings.com_direction, currDir.FullName & "\combinetmp\" & "0000" & j.ToString & IO.Path.GetExtension(allFiles(0)), IIf(rbGIF.Checked, ImageFormat.Gif, imgFormat), Color.FromArgb(My.Settings.com_bgcolor), My.Settings.com_margin, My.Settings.com_spacing)
                                                 End If
                                                 j += 1
                                             Next
@@ -366,15 +367,15 @@ Partial Public Class Main
                             ' The status column shows the output name, and out_path is what the
                             ' "view now" prompt opens afterwards.
                             lvi.SubItems(4).Text = System.IO.Path.GetFileName(finalPath)
-                            o("result") = String.Empty
-                            o("out_path") = finalPath
+                            tags("result") = String.Empty
+                            tags("out_path") = finalPath
                             lvi.SubItems(4).ForeColor = Color.Blue
-                            doed = True
+                            converted = True
                         Catch ex As Exception
                             lvi.SubItems(4).Text = SelfService.GetWord("error")
-                            o("result") = "error"
+                            tags("result") = "error"
                             lvi.SubItems(4).ForeColor = Color.Red
-                            o("out_path") = String.Empty
+                            tags("out_path") = String.Empty
                         End Try
                         i += 1
                         ' Lets the progress panel repaint between PDFs while the controls stay
@@ -392,12 +393,12 @@ Partial Public Class Main
             My.Computer.Audio.Play(My.Settings.play_sound)
         End If
 
-        If doed Then
+        If converted Then
             If MsgBox(SelfService.GetWord("complete") + vbCrLf + SelfService.GetWord("view_now"), MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "PDF to JPG") = MsgBoxResult.Yes Then
                 For Each lvi As ListViewItem In tlv.Items
-                    o = lvi.Tag
+                    tags = lvi.Tag
                     ' Only existing folders are opened. Items that failed have an empty out_path.
-                    If FileIO.FileSystem.DirectoryExists(o("out_path")) Then TFile.ExecFileFolder(o("out_path"), AppWinStyle.NormalFocus)
+                    If FileIO.FileSystem.DirectoryExists(tags("out_path")) Then TFile.ExecFileFolder(tags("out_path"), AppWinStyle.NormalFocus)
                 Next
             End If
         End If
