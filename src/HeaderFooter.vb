@@ -2,7 +2,7 @@ Imports System.Drawing.Text
 Imports TSSFL.Utility
 
 Public Class HeaderFooter
-    Dim _oldPic As String = ""
+    Dim _basePic As String = ""
     Dim _footerPic As String = ""
     Dim _headerPic As String = ""
     Private Sub LoadSettings()
@@ -93,7 +93,6 @@ Public Class HeaderFooter
         End If
         Me.tbTransF.Value = s.footer_trans
         Me.lTransVF.Text = s.footer_trans & "%"
-        s = Nothing
     End Sub
 
     Private Sub Me_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
@@ -101,7 +100,7 @@ Public Class HeaderFooter
 
         ' These paths must be set before LoadSettings, because assigning control values there
         ' raises GetPreview, which reads and writes these files.
-        _oldPic = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\TSS\PTJ\preview.jpeg"
+        _basePic = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\TSS\PTJ\preview.jpeg"
         _headerPic = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\TSS\PTJ\header.jpeg"
         _footerPic = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\TSS\PTJ\footer.jpeg"
 
@@ -231,7 +230,6 @@ Public Class HeaderFooter
         s.header_trans = Me.tbTransH.Value
         s.footer_trans = Me.tbTransF.Value
         s.Save()
-        s = Nothing
         Return True
     End Function
 
@@ -281,7 +279,7 @@ Public Class HeaderFooter
         TFile.ExecFileFolder(Me.pbPreview.ImageLocation, AppWinStyle.NormalFocus)
     End Sub
 
-    Private Sub pbPreview_Click(sender As System.Object, e As System.EventArgs) Handles pbPreview.DoubleClick
+    Private Sub pbPreview_DoubleClick(sender As System.Object, e As System.EventArgs) Handles pbPreview.DoubleClick
         If Not startPath Like "*Debug" Then On Error Resume Next
 
         Me.bFull.PerformClick()
@@ -294,21 +292,21 @@ Public Class HeaderFooter
         Dim wmPos As TImage.WatermarkPosition
         If Not Me.cbHeader.Checked AndAlso Not Me.cbFooter.Checked Then
             ' With neither enabled, the unmodified base preview image is shown.
-            Me.pbPreview.ImageLocation = _oldPic
+            Me.pbPreview.ImageLocation = _basePic
         Else
             If Me.cbHeader.Checked Then
                 Select Case cbPosH.SelectedIndex
                     Case 0
-                        wmPos = TImage.WatermarkPosition.Top_Left
+                        wmPos = TImage.WatermarkPosition.TopLeft
                     Case 1
-                        wmPos = TImage.WatermarkPosition.Top_Center
+                        wmPos = TImage.WatermarkPosition.TopCenter
                     Case 2
-                        wmPos = TImage.WatermarkPosition.Top_Right
+                        wmPos = TImage.WatermarkPosition.TopRight
                 End Select
                 ' Opacity is 255 - CInt(percent * 2.55). For example 0% gives 255 (opaque), 20%
                 ' gives 255 - 51 = 204, and 100% gives 0, which is why SaveSettings refuses 100 on
                 ' an enabled header or footer.
-                TImage.AddWatermarkText(_oldPic,
+                TImage.AddWatermarkText(_basePic,
                                     _headerPic,
                                     Imaging.ImageFormat.Jpeg,
                                     Me.tbHeader.Text.Trim,
@@ -322,11 +320,11 @@ Public Class HeaderFooter
             If Me.cbFooter.Checked Then
                 Select Case cbPosF.SelectedIndex
                     Case 0
-                        wmPos = TImage.WatermarkPosition.Bottom_Left
+                        wmPos = TImage.WatermarkPosition.BottomLeft
                     Case 1
-                        wmPos = TImage.WatermarkPosition.Bottom_Center
+                        wmPos = TImage.WatermarkPosition.BottomCenter
                     Case 2
-                        wmPos = TImage.WatermarkPosition.Bottom_Right
+                        wmPos = TImage.WatermarkPosition.BottomRight
                 End Select
                 ' With both enabled, the footer is drawn onto the header output, so the header
                 ' file must be written first and the preview then shows both texts.
@@ -341,7 +339,7 @@ Public Class HeaderFooter
                                         Me.cbItalicF.Checked,
                                         Me.cbUnderF.Checked, wmPos, Me.lColorSF.BackColor, 255 - CInt(Me.tbTransF.Value * 2.55))
                 Else
-                    TImage.AddWatermarkText(_oldPic,
+                    TImage.AddWatermarkText(_basePic,
                                         _footerPic,
                                         Imaging.ImageFormat.Jpeg,
                                         Me.tbFooter.Text.Trim,
@@ -376,29 +374,29 @@ Public Class HeaderFooter
         ' holds a tooltip key.
         Me.Text = GetWord(Me.AccessibleDescription)
 
-        For Each I As Control In Me.Controls
-            If I.AccessibleDescription IsNot Nothing Then
-                If I.AccessibleDescription.Length > 0 Then
-                    I.Text = GetWord(I.AccessibleDescription)
+        For Each ctl As Control In Me.Controls
+            If ctl.AccessibleDescription IsNot Nothing Then
+                If ctl.AccessibleDescription.Length > 0 Then
+                    ctl.Text = GetWord(ctl.AccessibleDescription)
                 End If
             End If
-            If I.AccessibleName IsNot Nothing Then
-                If I.AccessibleName.Length > 0 Then
-                    tt.SetToolTip(I, GetWord(I.AccessibleName))
+            If ctl.AccessibleName IsNot Nothing Then
+                If ctl.AccessibleName.Length > 0 Then
+                    tt.SetToolTip(ctl, GetWord(ctl.AccessibleName))
                 End If
             End If
             ' Only direct children of a group box are localized. Tooltips apply only to top-level
             ' controls.
-            If TypeOf (I) Is GroupBox Then
-                For Each II As Control In I.Controls
-                    If II.AccessibleDescription IsNot Nothing Then
-                        If II.AccessibleDescription.Length > 0 Then
-                            II.Text = GetWord(II.AccessibleDescription)
+            If TypeOf ctl Is GroupBox Then
+                For Each child As Control In ctl.Controls
+                    If child.AccessibleDescription IsNot Nothing Then
+                        If child.AccessibleDescription.Length > 0 Then
+                            child.Text = GetWord(child.AccessibleDescription)
                         End If
                     End If
-                Next II
+                Next child
             End If
-        Next I
+        Next ctl
 
         ' This replaces the designer's entries with localized ones. Keep the order Left, Center,
         ' Right, because indices 0, 1 and 2 map to "L", "C", "R" and to the watermark positions.
@@ -411,15 +409,15 @@ Public Class HeaderFooter
         Me.cbPosF.Items.Add(GetWord("center1"))
         Me.cbPosF.Items.Add(GetWord("right1"))
 
-        ' iSplit ends as the widest of the six header labels after localization. With the designer
-        ' texts that is lTransH at 78.
-        Dim iSplit As Integer = Me.lText.Width
-        If Me.lFont.Width > iSplit Then iSplit = Me.lFont.Width
-        If Me.lSize.Width > iSplit Then iSplit = Me.lSize.Width
-        If Me.lPos.Width > iSplit Then iSplit = Me.lPos.Width
-        If Me.lColorL.Width > iSplit Then iSplit = Me.lColorL.Width
-        If Me.lTransH.Width > iSplit Then iSplit = Me.lTransH.Width
-        Me.lText.Left = Me.lText.Left + iSplit - Me.lText.Width
+        ' widest ends as the width of the widest of the six header labels after localization. With
+        ' the designer texts that is lTransH at 78.
+        Dim widest As Integer = Me.lText.Width
+        If Me.lFont.Width > widest Then widest = Me.lFont.Width
+        If Me.lSize.Width > widest Then widest = Me.lSize.Width
+        If Me.lPos.Width > widest Then widest = Me.lPos.Width
+        If Me.lColorL.Width > widest Then widest = Me.lColorL.Width
+        If Me.lTransH.Width > widest Then widest = Me.lTransH.Width
+        Me.lText.Left = Me.lText.Left + widest - Me.lText.Width
         Me.lFont.Left = Me.lText.Left + Me.lText.Width - Me.lFont.Width
         Me.lSize.Left = Me.lText.Left + Me.lText.Width - Me.lSize.Width
         Me.lPos.Left = Me.lText.Left + Me.lText.Width - Me.lPos.Width
@@ -477,7 +475,7 @@ Public Class HeaderFooter
 
     End Sub
 
-    Private Sub llGetCodeH_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llGetCodeH.LinkClicked, llGetCodeF.LinkClicked
+    Private Sub llGetCode_LinkClicked(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llGetCodeH.LinkClicked, llGetCodeF.LinkClicked
         If Not startPath Like "*Debug" Then On Error Resume Next
 
         ' The copied code is the signed ARGB integer in decimal, the same form as the stored

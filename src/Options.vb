@@ -12,22 +12,22 @@ Public Class Options
         ' Control texts are looked up by the key held in AccessibleDescription.
         Me.Text = GetWord(Me.AccessibleDescription)
 
-        For Each I As Control In Me.Controls
-            If I.AccessibleDescription IsNot Nothing Then
-                If I.AccessibleDescription.Length > 0 Then
-                    I.Text = GetWord(I.AccessibleDescription)
+        For Each ctl As Control In Me.Controls
+            If ctl.AccessibleDescription IsNot Nothing Then
+                If ctl.AccessibleDescription.Length > 0 Then
+                    ctl.Text = GetWord(ctl.AccessibleDescription)
                 End If
             End If
-            If TypeOf (I) Is GroupBox Then
-                For Each II As Control In I.Controls
-                    If II.AccessibleDescription IsNot Nothing Then
-                        If II.AccessibleDescription.Length > 0 Then
-                            II.Text = GetWord(II.AccessibleDescription)
+            If TypeOf ctl Is GroupBox Then
+                For Each child As Control In ctl.Controls
+                    If child.AccessibleDescription IsNot Nothing Then
+                        If child.AccessibleDescription.Length > 0 Then
+                            child.Text = GetWord(child.AccessibleDescription)
                         End If
                     End If
-                Next II
+                Next child
             End If
-        Next I
+        Next ctl
     End Sub
 
     Private Sub LoadSettings()
@@ -65,7 +65,6 @@ Public Class Options
         Me.nudSpacing.Value = s.com_spacing
         Me.lBgColorS.BackColor = Color.FromArgb(s.com_bgcolor)
         Me.tbSound.Text = s.play_sound
-        s = Nothing
     End Sub
 
     Private Sub SaveSettings()
@@ -86,7 +85,6 @@ Public Class Options
         s.com_bgcolor = Me.lBgColorS.BackColor.ToArgb
         s.play_sound = Me.tbSound.Text.Trim
         s.Save()
-        s = Nothing
     End Sub
 
     Private Sub bOK_Click(sender As System.Object, e As System.EventArgs) Handles bOK.Click
