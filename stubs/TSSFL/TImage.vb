@@ -6,7 +6,7 @@ Namespace TSSFL.Utility
 
     Public NotInheritable Class TImage
 
-        ''' <summary>Where AddWatermarkText puts the text. The names with and without "_" are the same values.</summary>
+        ''' <summary>Where AddWatermarkText puts the text.</summary>
         Public Enum WatermarkPosition
             TopLeft = 0
             TopCenter = 1
@@ -15,12 +15,6 @@ Namespace TSSFL.Utility
             BottomLeft = 4
             BottomCenter = 5
             BottomRight = 6
-            Top_Left = TopLeft
-            Top_Center = TopCenter
-            Top_Right = TopRight
-            Bottom_Left = BottomLeft
-            Bottom_Center = BottomCenter
-            Bottom_Right = BottomRight
         End Enum
 
         Private Const TextMargin As Integer = 10
