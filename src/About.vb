@@ -107,7 +107,7 @@ Public Class About
         ' Words are joined with no separator, so each translation must carry its own trailing
         ' space.
         Me.Text = SelfService.GetWord("about") & "PDF to JPG"
-        lVer.Text = SelfService.GetWord("version") & "21.1 (" & SelfService.GetWord("build") & "086)"
+        lVer.Text = SelfService.GetWord("version") & MAIN_VER & " (" & SelfService.GetWord("build") & BUILD_VER & ")"
         lCopyright.Text = SelfService.GetWord("copyright") & Declarer.copyright & " ZaldaNor Software Limited. " & SelfService.GetWord("rights")
         tt.SetToolTip(pbProdLogo, SelfService.GetWord("prod_home"))
         tt.SetToolTip(pbCompLogo, SelfService.GetWord("comp_home"))
