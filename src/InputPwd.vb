@@ -11,16 +11,16 @@ Public Class InputPwd
             On Error Resume Next
         End If
         Dim item As ListViewItem = Main.tlv.SelectedItems(0)
-        Dim dcInfo As Dictionary(Of String, String) = item.Tag
+        Dim tags As Dictionary(Of String, String) = item.Tag
         ' A result of -1 means the password failed; the temporary copy is opened when its path is
         ' non-empty, otherwise the path held in the tooltip.
-        Dim pages As Integer = SelfService.GetPages(IIf(dcInfo("tmp_path").Length > 0, dcInfo("tmp_path"), item.ToolTipText).ToString, tb.Text)
+        Dim pages As Integer = SelfService.GetPages(IIf(tags("tmp_path").Length > 0, tags("tmp_path"), item.ToolTipText), tb.Text)
         If pages <> -1 Then
             item.SubItems(2).Text = pages.ToString
             item.ImageIndex = 1
-            dcInfo("pwd") = tb.Text
+            tags("pwd") = tb.Text
             item.SubItems(4).Text = SelfService.GetWord("ready")
-            dcInfo("result") = "ready"
+            tags("result") = "ready"
             item.SubItems(2).ForeColor = item.SubItems(3).ForeColor
             item.SubItems(4).ForeColor = item.SubItems(3).ForeColor
             Me.Close()

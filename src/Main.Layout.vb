@@ -76,15 +76,15 @@ Partial Public Class Main
 		Next
 
 		' Translate status texts
-		Dim lvi As ListViewItem, file As Dictionary(Of String, String)
+		Dim lvi As ListViewItem, tags As Dictionary(Of String, String)
 		For Each lvi In tlv.Items
 			' Each item's Tag must be a dictionary with "pages" and "result" keys. Subitems 2 to 4
 			' are page count, page range and status.
-			file = DirectCast(lvi.Tag, Dictionary(Of String, String))
-			If file("pages").Length > 0 Then lvi.SubItems(3).Text = SelfService.GetWord(file("pages"))
-			If file("result").Length > 0 Then lvi.SubItems(4).Text = SelfService.GetWord(file("result"))
+			tags = DirectCast(lvi.Tag, Dictionary(Of String, String))
+			If tags("pages").Length > 0 Then lvi.SubItems(3).Text = SelfService.GetWord(tags("pages"))
+			If tags("result").Length > 0 Then lvi.SubItems(4).Text = SelfService.GetWord(tags("result"))
 			' The need_pass result also overwrites subitem 2.
-			If file("result") = "need_pass" Then lvi.SubItems(2).Text = SelfService.GetWord("need_pass")
+			If tags("result") = "need_pass" Then lvi.SubItems(2).Text = SelfService.GetWord("need_pass")
 		Next
 
 		' Mark the sorted column and sort the listview
