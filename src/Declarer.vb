@@ -3,7 +3,7 @@ Imports System.Xml
 Public Module Declarer
     Public Const MAIN_VER As String = "21.1",
         BUILD_VER As String = "086",
-        EFN As String = "PDF to JPG",
+        PRODUCT_NAME As String = "PDF to JPG",
         BS As Integer = 9
 
     Public Const AF As String = "Afrikaans", IN_L As String = "Bahasa Indonesia", DE As String = "Deutsch", EN As String = "English", ES As String = "Español", FR As String = "Français",
@@ -26,7 +26,7 @@ Public Module Declarer
         licExpire As String = String.Empty
 
     ''' <summary>
-    ''' xd exists from module start, but xeL stays Nothing until something assigns it.
+    ''' langDoc exists from module start, but langText stays Nothing until something assigns it.
     ''' </summary>
-    Public xeL As XmlElement, xd As New XmlDocument
+    Public langText As XmlElement, langDoc As New XmlDocument
 End Module

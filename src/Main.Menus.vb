@@ -391,8 +391,8 @@ NextFile:
 
         If oriLang <> My.Settings.lang Then
             ' The language code names the file, for example "pt_br" loads langs\pt_br.xml.
-            xd.Load(startPath & "\langs\" & My.Settings.lang & ".xml")
-            xeL = xd("LANG_TEXT")
+            langDoc.Load(startPath & "\langs\" & My.Settings.lang & ".xml")
+            langText = langDoc("LANG_TEXT")
             ReloadInterfacesWithLang()
         End If
     End Sub

@@ -14,7 +14,7 @@ Public Module SelfService
     Private _lastDoc As Integer
 
     Public Function GetWord(ByVal key As String) As String
-        Dim word As Xml.XmlElement = xeL(key)
+        Dim word As Xml.XmlElement = langText(key)
         If word Is Nothing Then Return String.Empty
         Return word.InnerText
     End Function
@@ -43,9 +43,9 @@ Public Module SelfService
         If TypeOf form Is About Then
             CType(form, About).lLicenseType.Text = IIf(licenseType.Length > 0, licenseType, GetWord("trial_version"))
         ElseIf licenseType.Length > 0 Then
-            form.Text = EFN & " - " & IIf(licUser.Length > 0, licUser, licCompany)
+            form.Text = PRODUCT_NAME & " - " & IIf(licUser.Length > 0, licUser, licCompany)
         Else
-            form.Text = EFN & " - " & GetWord("trial_version")
+            form.Text = PRODUCT_NAME & " - " & GetWord("trial_version")
         End If
     End Sub
 

@@ -9,8 +9,8 @@ Friend Module Helpers
     ''' <summary>Start path, English words and first-launch settings, as Me_Startup sets them.</summary>
     Public Sub StartProgram()
         Declarer.startPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
-        Declarer.xd.Load(Declarer.startPath & "\langs\en.xml")
-        Declarer.xeL = Declarer.xd("LANG_TEXT")
+        Declarer.langDoc.Load(Declarer.startPath & "\langs\en.xml")
+        Declarer.langText = Declarer.langDoc("LANG_TEXT")
         Declarer.licenseType = String.Empty
         ' Every setting back to its default (Mono's Reset keeps the saved values).
         For Each p As Configuration.SettingsProperty In My.MySettings.Default.Properties

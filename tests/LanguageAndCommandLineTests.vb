@@ -8,7 +8,7 @@ Public Class LanguageAndCommandLineTests
 
     <Fact>
     Public Sub EveryLanguageInTheMenuLoadsItsWords()
-        Dim keys As String() = Declarer.xeL.ChildNodes.Cast(Of XmlNode).Select(Function(n) n.Name).ToArray()
+        Dim keys As String() = Declarer.langText.ChildNodes.Cast(Of XmlNode).Select(Function(n) n.Name).ToArray()
         Dim main As Main = ShowMain()
         Dim names As String() = main.cmsLangs.Items.OfType(Of ToolStripMenuItem).Select(Function(i) i.Text).Take(24).ToArray()
         For Each name As String In names

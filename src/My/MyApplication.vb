@@ -22,8 +22,8 @@ Namespace My
 
             'Read from XML
             Dim xmlPath As String = startPath + "\langs\" + MySettings.Default.lang + ".xml"
-            xd.Load(xmlPath)
-            xeL = xd.Item("LANG_TEXT")
+            langDoc.Load(xmlPath)
+            langText = langDoc.Item("LANG_TEXT")
 
             'Initial Settings when first launch
             UpgradeSettings()
