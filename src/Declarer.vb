@@ -4,7 +4,7 @@ Public Module Declarer
     Public Const MAIN_VER As String = "21.1",
         BUILD_VER As String = "086",
         PRODUCT_NAME As String = "PDF to JPG",
-        BS As Integer = 9
+        SPACING As Integer = 9
 
     Public Const AF As String = "Afrikaans", IN_L As String = "Bahasa Indonesia", DE As String = "Deutsch", EN As String = "English", ES As String = "Español", FR As String = "Français",
         HR As String = "Hrvatski", IT As String = "Italiano", HU As String = "Magyar", NL As String = "Nederlands", PL As String = "Polski", PT_BR As String = "Português (Brasil)",

@@ -424,27 +424,27 @@ Public Class HeaderFooter
         Me.lColorL.Left = Me.lText.Left + Me.lText.Width - Me.lColorL.Width
         Me.lTransH.Left = Me.lText.Left + Me.lText.Width - Me.lTransH.Width
 
-        Me.tbHeader.Left = Me.lText.Left + Me.lText.Width + 9
+        Me.tbHeader.Left = Me.lText.Left + Me.lText.Width + SPACING
         Me.cbFontNameH.Left = Me.tbHeader.Left
         Me.cbSizeH.Left = Me.tbHeader.Left
         Me.cbPosH.Left = Me.tbHeader.Left
         Me.lColorSH.Left = Me.tbHeader.Left
-        Me.tbTransH.Left = Me.tbHeader.Left - 9
-        Me.cbHeader.Left = Me.tbHeader.Left + 9
+        Me.tbTransH.Left = Me.tbHeader.Left - SPACING
+        Me.cbHeader.Left = Me.tbHeader.Left + SPACING
 
         ' The text box fills the group box up to the link label, keeping 9 px margins and 1 px for
         ' the border.
-        Me.tbHeader.Width = Me.gbHeader.Width - 1 - tbHeader.Left - Me.llGetCodeH.Width - 9
+        Me.tbHeader.Width = Me.gbHeader.Width - 1 - tbHeader.Left - Me.llGetCodeH.Width - SPACING
         Me.cbFontNameH.Width = Me.tbHeader.Width
         Me.cbPosH.Width = Me.tbHeader.Width
         ' 35 is the designer width of the percentage label showing "100%".
-        Me.lTransVH.Left = Me.gbHeader.Width - 1 - 35 - 9
-        Me.llGetCodeH.Left = Me.gbHeader.Width - 1 - Me.llGetCodeH.Width - 9
+        Me.lTransVH.Left = Me.gbHeader.Width - 1 - 35 - SPACING
+        Me.llGetCodeH.Left = Me.gbHeader.Width - 1 - Me.llGetCodeH.Width - SPACING
         Me.tbTransH.Width = Me.lTransVH.Left - 1 - Me.tbTransH.Left
-        Me.lColorSH.Width = Me.llGetCodeH.Left - 9 - Me.lColorSH.Left
-        Me.cbBoldH.Left = Me.cbSizeH.Left + Me.cbSizeH.Width + 9
-        Me.cbItalicH.Left = Me.cbBoldH.Left + Me.cbBoldH.Width + 9
-        Me.cbUnderH.Left = Me.cbItalicH.Left + Me.cbItalicH.Width + 9
+        Me.lColorSH.Width = Me.llGetCodeH.Left - SPACING - Me.lColorSH.Left
+        Me.cbBoldH.Left = Me.cbSizeH.Left + Me.cbSizeH.Width + SPACING
+        Me.cbItalicH.Left = Me.cbBoldH.Left + Me.cbBoldH.Width + SPACING
+        Me.cbUnderH.Left = Me.cbItalicH.Left + Me.cbItalicH.Width + SPACING
 
         ' The footer copies the header layout, so this must follow the header block.
         Me.lTextF.Left = Me.lText.Left

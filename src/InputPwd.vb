@@ -44,10 +44,10 @@ Public Class InputPwd
         Next
         ' The label auto-sizes to the translated text, so the form width follows it with a 9-pixel
         ' margin, e.g. left 9 + width 230 + 9 = 248.
-        Me.ClientSize = New System.Drawing.Size(l.Left + l.Width + 9, Me.ClientSize.Height)
+        Me.ClientSize = New System.Drawing.Size(l.Left + l.Width + SPACING, Me.ClientSize.Height)
         tb.Width = l.Width
-        bCancel.Left = Me.ClientSize.Width - 9 - bCancel.Width
-        bOK.Left = bCancel.Left - 9 - bOK.Width
+        bCancel.Left = Me.ClientSize.Width - SPACING - bCancel.Width
+        bOK.Left = bCancel.Left - SPACING - bOK.Width
     End Sub
 
     Private Sub Me_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown

@@ -221,23 +221,23 @@ Partial Public Class Main
 		' lPath.Left 9, and rbJPG and pPath both at 80.
 		Dim labelEdge As Integer = Me.lFormat.Width
 		If Me.lPath.Width > labelEdge Then labelEdge = Me.lPath.Width
-		labelEdge += 9
-		Me.bEmpty.Left = Me.bRemove.Left + Me.bRemove.Width + 9
-		Me.bViewOutput.Left = Me.bEmpty.Left + Me.bEmpty.Width + 9
+		labelEdge += SPACING
+		Me.bEmpty.Left = Me.bRemove.Left + Me.bRemove.Width + SPACING
+		Me.bViewOutput.Left = Me.bEmpty.Left + Me.bEmpty.Width + SPACING
 
-		Me.tbPath.Left = Me.rbCustomize.Left + Me.rbCustomize.Width + 9
+		Me.tbPath.Left = Me.rbCustomize.Left + Me.rbCustomize.Width + SPACING
 		Me.lFormat.Left = labelEdge - Me.lFormat.Width
-		Me.rbJPG.Left = Me.lFormat.Left + Me.lFormat.Width + 9
-		Me.rbPNG.Left = Me.rbJPG.Left + Me.rbJPG.Width + 9
-		Me.rbGIF.Left = Me.rbPNG.Left + Me.rbPNG.Width + 9
-		Me.rbBMP.Left = Me.rbGIF.Left + Me.rbGIF.Width + 9
-		Me.rbTIF.Left = Me.rbBMP.Left + Me.rbBMP.Width + 9
-		Me.rbPCX.Left = Me.rbTIF.Left + Me.rbTIF.Width + 9
-		Me.rbTGA.Left = Me.rbPCX.Left + Me.rbPCX.Width + 9
+		Me.rbJPG.Left = Me.lFormat.Left + Me.lFormat.Width + SPACING
+		Me.rbPNG.Left = Me.rbJPG.Left + Me.rbJPG.Width + SPACING
+		Me.rbGIF.Left = Me.rbPNG.Left + Me.rbPNG.Width + SPACING
+		Me.rbBMP.Left = Me.rbGIF.Left + Me.rbGIF.Width + SPACING
+		Me.rbTIF.Left = Me.rbBMP.Left + Me.rbBMP.Width + SPACING
+		Me.rbPCX.Left = Me.rbTIF.Left + Me.rbTIF.Width + SPACING
+		Me.rbTGA.Left = Me.rbPCX.Left + Me.rbPCX.Width + SPACING
 		Me.lPath.Left = labelEdge - Me.lPath.Width
-		Me.pPath.Left = Me.lPath.Left + Me.lPath.Width + 9
+		Me.pPath.Left = Me.lPath.Left + Me.lPath.Width + SPACING
 
-		Me.llOpt.Left = Me.llReset.Left + Me.llReset.Width + 9
+		Me.llOpt.Left = Me.llReset.Left + Me.llReset.Width + SPACING
 
 		' Spare width beyond the five columns, minus 40 kept free, is shared 30/12/18/20/20
 		' percent. For 140 spare: 100 is shared as +30, +12, +18, +20, +20.
@@ -313,22 +313,22 @@ Partial Public Class Main
 
 		' Layout runs from the bottom up with 9-pixel margins. At a client height of 600 and gbOpt
 		' height 100, gbOpt.Top is 491 and bDo.Top is 498.
-		Me.gbOpt.Top = Me.ClientSize.Height - 9 - Me.gbOpt.Height
+		Me.gbOpt.Top = Me.ClientSize.Height - SPACING - Me.gbOpt.Height
 		Me.bDo.Top = Me.gbOpt.Top + 7
-		Me.bDo.Left = Me.ClientSize.Width - 9 - Me.bDo.Width
+		Me.bDo.Left = Me.ClientSize.Width - SPACING - Me.bDo.Width
 		Me.gbOpt.Width = Me.bDo.Left - 18
 		Me.tlv.Width = Me.ClientSize.Width - 18
 		Me.tlv.Height = Me.gbOpt.Top - 2 - Me.tlv.Top
-		Me.bHelp.Left = Me.ClientSize.Width - 9 - Me.bHelp.Width
+		Me.bHelp.Left = Me.ClientSize.Width - SPACING - Me.bHelp.Width
 		' Top buttons chain leftwards from bHelp, each overlapping its neighbour by 1 pixel.
 		Me.bLicense.Left = Me.bHelp.Left + 1 - Me.bLicense.Width
 		Me.bLang.Left = Me.bLicense.Left + 1 - Me.bLang.Width
 		Me.bOpt.Left = Me.bLang.Left + 1 - Me.bOpt.Width
 
 		Me.pPath.Width = Me.gbOpt.Width - Me.pPath.Left - 2
-		Me.llOpen.Left = Me.pPath.Width - 9 - Me.llOpen.Width
-		Me.llSelPath.Left = Me.llOpen.Left - 9 - Me.llSelPath.Width
-		Me.tbPath.Width = Me.llSelPath.Left - 9 - Me.tbPath.Left
+		Me.llOpen.Left = Me.pPath.Width - SPACING - Me.llOpen.Width
+		Me.llSelPath.Left = Me.llOpen.Left - SPACING - Me.llSelPath.Width
+		Me.tbPath.Width = Me.llSelPath.Left - SPACING - Me.tbPath.Left
 
 		' Column 0 absorbs all remaining client width.
 		Me.tlv.Columns(0).Width = Me.tlv.ClientSize.Width _
