@@ -20,18 +20,18 @@ Partial Public Class Main
                 ' AddFiles receives no names.
                 AddFiles(ofd.FileNames)
             Case "bRemove"
-                Dim bRemoved As Boolean
+                Dim removed As Boolean
                 tlv.BeginUpdate()
                 ' _removing stays True for the whole removal loop and is cleared before EndUpdate.
                 _removing = True
                 For Each lv As ListViewItem In tlv.SelectedItems
                     lv.Remove()
-                    bRemoved = True
+                    removed = True
                 Next
                 _removing = False
                 tlv.EndUpdate()
                 ' This shows only when no item was selected.
-                If bRemoved = False Then MsgBox(SelfService.GetWord("no_remove"), MsgBoxStyle.Information, "PDF to JPG")
+                If removed = False Then MsgBox(SelfService.GetWord("no_remove"), MsgBoxStyle.Information, "PDF to JPG")
             Case "bOpenResult"
                 Dim dic As Dictionary(Of String, String) =
                     tlv.SelectedItems.Item(0).Tag
@@ -46,17 +46,17 @@ Partial Public Class Main
                     End If
                 End If
             Case "bViewOutput"
-                Dim bHasView As Boolean
+                Dim viewed As Boolean
                 For Each lv As ListViewItem In tlv.SelectedItems
                     Dim dic As Dictionary(Of String, String) = lv.Tag
                     If FileIO.FileSystem.DirectoryExists(dic("out_path")) = True Then
                         TFile.ExecFileFolder(dic("out_path"), AppWinStyle.NormalFocus)
-                        bHasView = True
+                        viewed = True
                     End If
                 Next
                 ' The message appears only when none of the selected items has an existing output
                 ' folder.
-                If bHasView = False Then MsgBox(SelfService.GetWord("no_view"), MsgBoxStyle.Information, "PDF to JPG")
+                If viewed = False Then MsgBox(SelfService.GetWord("no_view"), MsgBoxStyle.Information, "PDF to JPG")
             Case "llSelPath"
                 Dim fbd As New FolderBrowserDialog
                 fbd.Description = SelfService.GetWord("sel_out")

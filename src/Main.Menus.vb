@@ -228,13 +228,13 @@ Partial Public Class Main
         End Select
     End Sub
 
-    Friend Sub AddFiles(ByRef fn() As String)
+    Friend Sub AddFiles(ByRef paths() As String)
         If Not startPath Like "*Debug" Then
             On Error Resume Next
         End If
-        If fn.Length > 0 Then
+        If paths.Length > 0 Then
             tlv.BeginUpdate()
-            For Each singleFile As String In fn
+            For Each singleFile As String In paths
                 If IO.File.Exists(singleFile) = False Then Continue For
                 ' Rejects names shorter than "x.pdf" before the extension is read.
                 If singleFile.Length < 5 Then Continue For
