@@ -102,13 +102,13 @@ Partial Public Class Main
 		cb.Items.AddRange(New Object() {SelfService.GetWord("all"), SelfService.GetWord("range")})
 
 		' Translate texts on context menus
-		Dim cms As ContextMenuStrip, tsmi As ToolStripMenuItem, tsmi2 As ToolStripMenuItem, o As Object, o2 As Object
+		Dim menu As ContextMenuStrip, tsmi As ToolStripMenuItem, tsmi2 As ToolStripMenuItem, o As Object, o2 As Object
 		' Only context menus registered in components are translated, and only two menu levels
 		' deep.
 		For Each o In components.Components
 			If TypeOf o Is ContextMenuStrip Then
-				cms = DirectCast(o, ContextMenuStrip)
-				For Each o2 In cms.Items
+				menu = DirectCast(o, ContextMenuStrip)
+				For Each o2 In menu.Items
 					If TypeOf o2 Is ToolStripMenuItem Then
 						tsmi = DirectCast(o2, ToolStripMenuItem)
 						If tsmi.AccessibleDescription IsNot Nothing Then
