@@ -107,17 +107,15 @@ Partial Public Class Main
         For Each lvi As ListViewItem In tlv.Items
             ' Any status other than these four means the item has already been converted.
             If Not InStrings(lvi.SubItems(4).Text, {GetWord("need_pass"), GetWord("ready"), GetWord("no_exist"), GetWord("error")}) Then
-                ' OkCancel (1) Or AbortRetryIgnore (2) gives 3, the YesNoCancel style, so the
-                ' answer is Yes, No or Cancel.
-                _convertAgain = MsgBox(GetWord("already_converted"), MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question, "PDF to JPG")
+                _convertAgain = MsgBox(GetWord("already_converted"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, "PDF to JPG")
                 If _convertAgain = MsgBoxResult.Cancel Then Exit Sub
                 Exit For
             End If
         Next
 
         If licenseType.Length < 1 Then
-            ' The combined style gives Yes/No/Cancel again. Yes opens the purchase prompt and then
-            ' converts anyway, No converts without it, and Cancel stops.
+            ' OkCancel (1) Or AbortRetryIgnore (2) gives 3, the YesNoCancel style. Yes opens the
+            ' purchase prompt and then converts anyway, No converts without it, and Cancel stops.
             Select Case MsgBox(GetWord("dear_user") & vbCrLf & vbCrLf & GetWord("trial_limit_ptj") & vbCrLf & vbCrLf & GetWord("no_limit") & vbCrLf & vbCrLf & GetWord("ask_purchase"), MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question, "PDF to JPG")
                 Case MsgBoxResult.Cancel
                     Exit Sub
